@@ -194,7 +194,7 @@ Partial Public Class frmMain
     '	備考	: 
     '	履歴	: 2011.08.12
     '------------------------------------------------------------------------------------
-    Private Sub Set_Grid_UkeGPow(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_Grid_UkeGPow(ByVal Grid As AEC_GRID)
         Dim WGrid, HGrid As Integer
         Grid.Set_GridofRowCount_TxtAll(3)
         'ｶﾗﾑ設定
@@ -238,7 +238,7 @@ Partial Public Class frmMain
     '	備考	: 
     '	履歴	: 2011.08.12
     '------------------------------------------------------------------------------------
-    Private Sub Set_Grid_UkeGPow_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_Grid_UkeGPow_Data(ByVal Grid As AEC_GRID)
         Dim WGrid, HGrid, LC As Integer
         'ｶﾗﾑ幅
         WGrid = 90
@@ -281,7 +281,7 @@ Partial Public Class frmMain
     '	備考	: 
     '	履歴	: 2011.08.12
     '------------------------------------------------------------------------------------
-    Private Sub Get_Grid_UkeGPow_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Get_Grid_UkeGPow_Data(ByVal Grid As AEC_GRID)
         Dim LR As Integer
 
         ' Commits a cell that is still being edited; without it the last typed value is not read.

@@ -8,7 +8,7 @@ Partial Public Class frmMain
     '   ＰＣ鋼棒の諸元を入力する。
     '       Index   0:強軸,1:弱軸
     ' ========================================================================================
-    Public Sub Set_Grid_Horo_Data(ByVal Grid As GARDENIA_GRID, ByVal n As Integer, ByVal Index As Integer)
+    Public Sub Set_Grid_Horo_Data(ByVal Grid As AEC_GRID, ByVal n As Integer, ByVal Index As Integer)
         Dim Ro, Co As Integer
 
         ' The eight rows have a fixed order: area, yu, yl, ep, Ii, wu, wl, wp. Index 0 or 1 picks
@@ -37,7 +37,7 @@ Partial Public Class frmMain
     ' ========================================================================================
     '   Ｈａｌｆスパン長さを設定する。
     ' ========================================================================================
-    Private Sub Set_Grid_HoroLen_Data(ByVal Grid As GARDENIA_GRID, ByVal Index As Integer)
+    Private Sub Set_Grid_HoroLen_Data(ByVal Grid As AEC_GRID, ByVal Index As Integer)
         Dim i, k As Integer
 
         ' The height is fixed at 90 pixels below the header whatever the row count, so more rows
@@ -174,7 +174,7 @@ Partial Public Class frmMain
             Next i
 
         End If
-        Grid.GARDENIA_RowCount = Grid.RowCount           'GridをSort後、RowCountを変更すると
+        Grid.AEC_RowCount = Grid.RowCount           'GridをSort後、RowCountを変更すると
         'Gridの高さをもとに戻す
         Grid.Height = k + 2
 
@@ -189,7 +189,7 @@ Partial Public Class frmMain
     ' ========================================================================================
     '   Ｈａｌｆスパン長さをセーブする。
     ' ========================================================================================
-    Private Sub Get_Grid_HoroLen_Data(ByVal Grid As GARDENIA_GRID, ByVal Index As Integer)
+    Private Sub Get_Grid_HoroLen_Data(ByVal Grid As AEC_GRID, ByVal Index As Integer)
         Dim i, j As Integer
 
         Grid.EndEdit()
@@ -223,7 +223,7 @@ Partial Public Class frmMain
     ' ========================================================================================
     '   Ｈａｌｆスパン長さのチェックを行う。（片側１本入力）
     ' ========================================================================================
-    Private Sub Set_Grid_HoroLen_Chk_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_Grid_HoroLen_Chk_Data(ByVal Grid As AEC_GRID)
         Dim i As Integer
         Dim Si, Saa, Sbb As Double
 
@@ -265,7 +265,7 @@ Partial Public Class frmMain
     ' ========================================================================================
     '   Ｔ形断面詳細表示グリッダー作成
     ' ========================================================================================
-    Private Sub Set_GridofT_Horo(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_GridofT_Horo(ByVal Grid As AEC_GRID)
         Dim i As Integer
         Dim w, h As Single
         Dim dbSrc As New BindingSource
@@ -327,14 +327,14 @@ Partial Public Class frmMain
         Grid.Height = h + 2
         Grid.Set_KetaMoji(0, "##0", True)
         Grid.Set_KetaMoji(1, "##0", True)
-        Grid.GARDENIA_LineNoFlag = True
-        Grid.GARDENIA_EnterFlg = True
+        Grid.AEC_LineNoFlag = True
+        Grid.AEC_EnterFlg = True
 
     End Sub
     ' ========================================================================================
     '   Ｔ形断面詳細データを設定する
     ' ========================================================================================
-    Private Sub Set_GridofT_Horo_Data(ByVal Index As Integer, ByVal m As Integer, ByVal n As Integer, ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_GridofT_Horo_Data(ByVal Index As Integer, ByVal m As Integer, ByVal n As Integer, ByVal Grid As AEC_GRID)
         Dim i As Integer
 
         ' TDan(m, n) must not exceed the grid's rows (3), or Rows(i) fails.
@@ -357,7 +357,7 @@ Partial Public Class frmMain
     ' ========================================================================================
     '   Ｔ形断面詳細データをセーブする
     ' ========================================================================================
-    Private Sub Get_GridofT_Horo_Data(ByVal Index As Integer, ByVal m As Integer, ByVal n As Integer, ByVal Grid As GARDENIA_GRID)
+    Private Sub Get_GridofT_Horo_Data(ByVal Index As Integer, ByVal m As Integer, ByVal n As Integer, ByVal Grid As AEC_GRID)
         Dim i, n1 As Integer
 
         Grid.EndEdit()
@@ -384,7 +384,7 @@ Partial Public Class frmMain
     ' ========================================================================================
     '   同想定着応力度データを設定する（ＰＣ部材以外）
     ' ========================================================================================
-    Private Sub Set_Grid_Doso_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_Grid_Doso_Data(ByVal Grid As AEC_GRID)
         Dim i, j As Integer
 
         '       全想定数分
@@ -417,12 +417,12 @@ Partial Public Class frmMain
         Grid.CurrentCell.Selected = False
         Grid.CurrentRow.Selected = False
         '              セルの書式設定時はNPはRowsCount以下にすること！！！
-        Grid.GARDENIA_RowCount = KuiData2(KuHNum(0)).KRow(kuiNum(3)).Doso.Np
+        Grid.AEC_RowCount = KuiData2(KuHNum(0)).KRow(kuiNum(3)).Doso.Np
     End Sub
     ' ========================================================================================
     '   同想定着応力度データを保存する（ＰＣ部材以外）
     ' ========================================================================================
-    Private Sub Get_Grid_Doso_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Get_Grid_Doso_Data(ByVal Grid As AEC_GRID)
         Dim i, Np As Integer
 
         Grid.EndEdit()
@@ -457,7 +457,7 @@ Partial Public Class frmMain
     ' =======================================================================================
     '   緊張材データをGridに書き込む(Ver3.0)
     ' =======================================================================================
-    Public Sub Set_Grid_TKList_Data(ByVal Grid As GARDENIA_GRID)
+    Public Sub Set_Grid_TKList_Data(ByVal Grid As AEC_GRID)
         Dim i As Integer
 
         '-------------------新規追加？

@@ -30,7 +30,7 @@ Partial Class frmPYat
         Me.Bt_OK = New System.Windows.Forms.Button
         Me.Bt_Cancel = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
-        Me.GridofPYat = New JBK_PC.GARDENIA_GRID
+        Me.GridofPYat = New JBK_PC.AEC_GRID
         CType(Me.GridofPYat, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -63,22 +63,22 @@ Partial Class frmPYat
         '
         'GridofPYat
         '
-        Me.GridofPYat.GARDENIA_Cell_EditFlg = True
-        Me.GridofPYat.GARDENIA_CellBackColorNotEdit = System.Drawing.Color.LightGray
-        Me.GridofPYat.GARDENIA_CellColorCheckOn = System.Drawing.Color.LightGreen
-        Me.GridofPYat.GARDENIA_CellForeColorNotEdit = System.Drawing.Color.Black
-        Me.GridofPYat.GARDENIA_CellPst_ReadOnlyFlg = False
-        Me.GridofPYat.GARDENIA_EnterFlg = False
-        Me.GridofPYat.GARDENIA_GridName = ""
-        Me.GridofPYat.GARDENIA_Gyo_CFlg = False
-        Me.GridofPYat.GARDENIA_Gyo_Nmax = 0
-        Me.GridofPYat.GARDENIA_HelpMsgCtl = Nothing
-        Me.GridofPYat.GARDENIA_HelpMsgFlag = False
-        Me.GridofPYat.GARDENIA_KeyCmdDelFlg = False
-        Me.GridofPYat.GARDENIA_LineMenuFlag = False
-        Me.GridofPYat.GARDENIA_LineNoFlag = False
-        Me.GridofPYat.GARDENIA_RowCount = 0
-        Me.GridofPYat.GARDENIA_SelectCellColor_Flg = False
+        Me.GridofPYat.AEC_Cell_EditFlg = True
+        Me.GridofPYat.AEC_CellBackColorNotEdit = System.Drawing.Color.LightGray
+        Me.GridofPYat.AEC_CellColorCheckOn = System.Drawing.Color.LightGreen
+        Me.GridofPYat.AEC_CellForeColorNotEdit = System.Drawing.Color.Black
+        Me.GridofPYat.AEC_CellPst_ReadOnlyFlg = False
+        Me.GridofPYat.AEC_EnterFlg = False
+        Me.GridofPYat.AEC_GridName = ""
+        Me.GridofPYat.AEC_Gyo_CFlg = False
+        Me.GridofPYat.AEC_Gyo_Nmax = 0
+        Me.GridofPYat.AEC_HelpMsgCtl = Nothing
+        Me.GridofPYat.AEC_HelpMsgFlag = False
+        Me.GridofPYat.AEC_KeyCmdDelFlg = False
+        Me.GridofPYat.AEC_LineMenuFlag = False
+        Me.GridofPYat.AEC_LineNoFlag = False
+        Me.GridofPYat.AEC_RowCount = 0
+        Me.GridofPYat.AEC_SelectCellColor_Flg = False
         Me.GridofPYat.AllowUserToAddRows = False
         Me.GridofPYat.AllowUserToDeleteRows = False
         Me.GridofPYat.AllowUserToResizeColumns = False
@@ -139,7 +139,7 @@ Partial Class frmPYat
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents GridofPYat As GARDENIA_GRID
+    Friend WithEvents GridofPYat As AEC_GRID
     Friend WithEvents Bt_OK As System.Windows.Forms.Button
     Friend WithEvents Bt_Cancel As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -43,7 +43,7 @@ Public Class frmPYat
     '   備考　：
     '   履歴　：  2011/08/19
     '------------------------------------------------------------------------------
-    Private Sub Set_Grid_PYat(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_Grid_PYat(ByVal Grid As AEC_GRID)
         Dim WGrid, HGrid As Integer
         Grid.Set_GridofRowCount_TxtAll(1)
         'ｽﾊﾟﾝ設定
@@ -85,7 +85,7 @@ Public Class frmPYat
     '   備考　：
     '   履歴　：  2011/08/19
     '------------------------------------------------------------------------------
-    Private Sub Set_Grid_PYat_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_Grid_PYat_Data(ByVal Grid As AEC_GRID)
         Call Set_Grid_PYat(Grid)
 
         If Blgdata.Kihon.S_Hoko = 0 Then
@@ -110,7 +110,7 @@ Public Class frmPYat
 
     End Sub
 
-    Private Sub Get_Grid_PYat_Data(ByVal Grid As GARDENIA_GRID)
+    Private Sub Get_Grid_PYat_Data(ByVal Grid As AEC_GRID)
         If Blgdata.Kihon.S_Hoko = 0 Then
             For LR As Integer = 1 To Blgdata.GPow.yHT
                 ' Val reads a blank cell as 0. On the next open that cell is shown, and stored, as

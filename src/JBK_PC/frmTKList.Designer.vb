@@ -81,8 +81,8 @@ Partial Class frmTKList
         Me.Txt_gm005 = New System.Windows.Forms.TextBox()
         Me.Txt_gm004 = New System.Windows.Forms.TextBox()
         Me.Txt_gm003 = New System.Windows.Forms.TextBox()
-        Me.GridofTKLpc00 = New JBK_PC.GARDENIA_GRID()
-        Me.GridofTKLpc01 = New JBK_PC.GARDENIA_GRID()
+        Me.GridofTKLpc00 = New JBK_PC.AEC_GRID()
+        Me.GridofTKLpc01 = New JBK_PC.AEC_GRID()
         Me.Pic_gmp01 = New System.Windows.Forms.PictureBox()
         Me.Tab_P001 = New System.Windows.Forms.TabPage()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
@@ -106,7 +106,7 @@ Partial Class frmTKList
         Me.Pic_gme03 = New System.Windows.Forms.PictureBox()
         Me.Pic_gme02 = New System.Windows.Forms.PictureBox()
         Me.Pic_gme01 = New System.Windows.Forms.PictureBox()
-        Me.GridofTKLst = New JBK_PC.GARDENIA_GRID()
+        Me.GridofTKLst = New JBK_PC.AEC_GRID()
         Me.Pic_gme00 = New System.Windows.Forms.PictureBox()
         Me.Pic_gme04 = New System.Windows.Forms.PictureBox()
         CType(Me.Pic_gmh00, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -580,22 +580,22 @@ Partial Class frmTKList
         '
         'GridofTKLpc00
         '
-        Me.GridofTKLpc00.GARDENIA_Cell_EditFlg = True
-        Me.GridofTKLpc00.GARDENIA_CellBackColorNotEdit = System.Drawing.Color.LightGray
-        Me.GridofTKLpc00.GARDENIA_CellColorCheckOn = System.Drawing.Color.LightGreen
-        Me.GridofTKLpc00.GARDENIA_CellForeColorNotEdit = System.Drawing.Color.Black
-        Me.GridofTKLpc00.GARDENIA_CellPst_ReadOnlyFlg = False
-        Me.GridofTKLpc00.GARDENIA_EnterFlg = False
-        Me.GridofTKLpc00.GARDENIA_GridName = ""
-        Me.GridofTKLpc00.GARDENIA_Gyo_CFlg = False
-        Me.GridofTKLpc00.GARDENIA_Gyo_Nmax = CType(0, Short)
-        Me.GridofTKLpc00.GARDENIA_HelpMsgCtl = Nothing
-        Me.GridofTKLpc00.GARDENIA_HelpMsgFlag = False
-        Me.GridofTKLpc00.GARDENIA_KeyCmdDelFlg = False
-        Me.GridofTKLpc00.GARDENIA_LineMenuFlag = False
-        Me.GridofTKLpc00.GARDENIA_LineNoFlag = False
-        Me.GridofTKLpc00.GARDENIA_RowCount = CType(0, Short)
-        Me.GridofTKLpc00.GARDENIA_SelectCellColor_Flg = False
+        Me.GridofTKLpc00.AEC_Cell_EditFlg = True
+        Me.GridofTKLpc00.AEC_CellBackColorNotEdit = System.Drawing.Color.LightGray
+        Me.GridofTKLpc00.AEC_CellColorCheckOn = System.Drawing.Color.LightGreen
+        Me.GridofTKLpc00.AEC_CellForeColorNotEdit = System.Drawing.Color.Black
+        Me.GridofTKLpc00.AEC_CellPst_ReadOnlyFlg = False
+        Me.GridofTKLpc00.AEC_EnterFlg = False
+        Me.GridofTKLpc00.AEC_GridName = ""
+        Me.GridofTKLpc00.AEC_Gyo_CFlg = False
+        Me.GridofTKLpc00.AEC_Gyo_Nmax = CType(0, Short)
+        Me.GridofTKLpc00.AEC_HelpMsgCtl = Nothing
+        Me.GridofTKLpc00.AEC_HelpMsgFlag = False
+        Me.GridofTKLpc00.AEC_KeyCmdDelFlg = False
+        Me.GridofTKLpc00.AEC_LineMenuFlag = False
+        Me.GridofTKLpc00.AEC_LineNoFlag = False
+        Me.GridofTKLpc00.AEC_RowCount = CType(0, Short)
+        Me.GridofTKLpc00.AEC_SelectCellColor_Flg = False
         Me.GridofTKLpc00.AllowUserToAddRows = False
         Me.GridofTKLpc00.AllowUserToDeleteRows = False
         Me.GridofTKLpc00.AllowUserToResizeColumns = False
@@ -636,22 +636,22 @@ Partial Class frmTKList
         '
         'GridofTKLpc01
         '
-        Me.GridofTKLpc01.GARDENIA_Cell_EditFlg = True
-        Me.GridofTKLpc01.GARDENIA_CellBackColorNotEdit = System.Drawing.Color.LightGray
-        Me.GridofTKLpc01.GARDENIA_CellColorCheckOn = System.Drawing.Color.LightGreen
-        Me.GridofTKLpc01.GARDENIA_CellForeColorNotEdit = System.Drawing.Color.Black
-        Me.GridofTKLpc01.GARDENIA_CellPst_ReadOnlyFlg = False
-        Me.GridofTKLpc01.GARDENIA_EnterFlg = False
-        Me.GridofTKLpc01.GARDENIA_GridName = ""
-        Me.GridofTKLpc01.GARDENIA_Gyo_CFlg = False
-        Me.GridofTKLpc01.GARDENIA_Gyo_Nmax = CType(0, Short)
-        Me.GridofTKLpc01.GARDENIA_HelpMsgCtl = Nothing
-        Me.GridofTKLpc01.GARDENIA_HelpMsgFlag = False
-        Me.GridofTKLpc01.GARDENIA_KeyCmdDelFlg = False
-        Me.GridofTKLpc01.GARDENIA_LineMenuFlag = False
-        Me.GridofTKLpc01.GARDENIA_LineNoFlag = False
-        Me.GridofTKLpc01.GARDENIA_RowCount = CType(0, Short)
-        Me.GridofTKLpc01.GARDENIA_SelectCellColor_Flg = False
+        Me.GridofTKLpc01.AEC_Cell_EditFlg = True
+        Me.GridofTKLpc01.AEC_CellBackColorNotEdit = System.Drawing.Color.LightGray
+        Me.GridofTKLpc01.AEC_CellColorCheckOn = System.Drawing.Color.LightGreen
+        Me.GridofTKLpc01.AEC_CellForeColorNotEdit = System.Drawing.Color.Black
+        Me.GridofTKLpc01.AEC_CellPst_ReadOnlyFlg = False
+        Me.GridofTKLpc01.AEC_EnterFlg = False
+        Me.GridofTKLpc01.AEC_GridName = ""
+        Me.GridofTKLpc01.AEC_Gyo_CFlg = False
+        Me.GridofTKLpc01.AEC_Gyo_Nmax = CType(0, Short)
+        Me.GridofTKLpc01.AEC_HelpMsgCtl = Nothing
+        Me.GridofTKLpc01.AEC_HelpMsgFlag = False
+        Me.GridofTKLpc01.AEC_KeyCmdDelFlg = False
+        Me.GridofTKLpc01.AEC_LineMenuFlag = False
+        Me.GridofTKLpc01.AEC_LineNoFlag = False
+        Me.GridofTKLpc01.AEC_RowCount = CType(0, Short)
+        Me.GridofTKLpc01.AEC_SelectCellColor_Flg = False
         Me.GridofTKLpc01.AllowUserToAddRows = False
         Me.GridofTKLpc01.AllowUserToDeleteRows = False
         Me.GridofTKLpc01.AllowUserToResizeColumns = False
@@ -934,22 +934,22 @@ Partial Class frmTKList
         '
         'GridofTKLst
         '
-        Me.GridofTKLst.GARDENIA_Cell_EditFlg = True
-        Me.GridofTKLst.GARDENIA_CellBackColorNotEdit = System.Drawing.Color.LightGray
-        Me.GridofTKLst.GARDENIA_CellColorCheckOn = System.Drawing.Color.LightGreen
-        Me.GridofTKLst.GARDENIA_CellForeColorNotEdit = System.Drawing.Color.Black
-        Me.GridofTKLst.GARDENIA_CellPst_ReadOnlyFlg = False
-        Me.GridofTKLst.GARDENIA_EnterFlg = False
-        Me.GridofTKLst.GARDENIA_GridName = ""
-        Me.GridofTKLst.GARDENIA_Gyo_CFlg = False
-        Me.GridofTKLst.GARDENIA_Gyo_Nmax = CType(0, Short)
-        Me.GridofTKLst.GARDENIA_HelpMsgCtl = Nothing
-        Me.GridofTKLst.GARDENIA_HelpMsgFlag = False
-        Me.GridofTKLst.GARDENIA_KeyCmdDelFlg = False
-        Me.GridofTKLst.GARDENIA_LineMenuFlag = False
-        Me.GridofTKLst.GARDENIA_LineNoFlag = False
-        Me.GridofTKLst.GARDENIA_RowCount = CType(0, Short)
-        Me.GridofTKLst.GARDENIA_SelectCellColor_Flg = False
+        Me.GridofTKLst.AEC_Cell_EditFlg = True
+        Me.GridofTKLst.AEC_CellBackColorNotEdit = System.Drawing.Color.LightGray
+        Me.GridofTKLst.AEC_CellColorCheckOn = System.Drawing.Color.LightGreen
+        Me.GridofTKLst.AEC_CellForeColorNotEdit = System.Drawing.Color.Black
+        Me.GridofTKLst.AEC_CellPst_ReadOnlyFlg = False
+        Me.GridofTKLst.AEC_EnterFlg = False
+        Me.GridofTKLst.AEC_GridName = ""
+        Me.GridofTKLst.AEC_Gyo_CFlg = False
+        Me.GridofTKLst.AEC_Gyo_Nmax = CType(0, Short)
+        Me.GridofTKLst.AEC_HelpMsgCtl = Nothing
+        Me.GridofTKLst.AEC_HelpMsgFlag = False
+        Me.GridofTKLst.AEC_KeyCmdDelFlg = False
+        Me.GridofTKLst.AEC_LineMenuFlag = False
+        Me.GridofTKLst.AEC_LineNoFlag = False
+        Me.GridofTKLst.AEC_RowCount = CType(0, Short)
+        Me.GridofTKLst.AEC_SelectCellColor_Flg = False
         Me.GridofTKLst.AllowUserToAddRows = False
         Me.GridofTKLst.AllowUserToDeleteRows = False
         Me.GridofTKLst.AllowUserToResizeColumns = False
@@ -1078,12 +1078,12 @@ Partial Class frmTKList
     Friend WithEvents Bt_OK1 As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents GridofTKLst As JBK_PC.GARDENIA_GRID
+    Friend WithEvents GridofTKLst As JBK_PC.AEC_GRID
     Friend WithEvents Tab_C001 As System.Windows.Forms.TabControl
     Friend WithEvents Tab_P000 As System.Windows.Forms.TabPage
     Friend WithEvents Tab_P001 As System.Windows.Forms.TabPage
     Friend WithEvents Pic_gmp01 As System.Windows.Forms.PictureBox
-    Friend WithEvents GridofTKLpc01 As JBK_PC.GARDENIA_GRID
+    Friend WithEvents GridofTKLpc01 As JBK_PC.AEC_GRID
     Friend WithEvents Bt_OK0 As System.Windows.Forms.Button
     Friend WithEvents Bt_Cancel0 As System.Windows.Forms.Button
     Friend WithEvents Bt_Save0 As System.Windows.Forms.Button
@@ -1096,7 +1096,7 @@ Partial Class frmTKList
     Friend WithEvents Txt_gm005 As System.Windows.Forms.TextBox
     Friend WithEvents Txt_gm004 As System.Windows.Forms.TextBox
     Friend WithEvents Txt_gm003 As System.Windows.Forms.TextBox
-    Friend WithEvents GridofTKLpc00 As JBK_PC.GARDENIA_GRID
+    Friend WithEvents GridofTKLpc00 As JBK_PC.AEC_GRID
     Friend WithEvents Pic_gmp00 As System.Windows.Forms.PictureBox
     Friend WithEvents Chk_gm00 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox

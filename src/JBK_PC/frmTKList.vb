@@ -23,7 +23,7 @@ Public Class frmTKList
     ''' GridofTKp(0) is the front-view grid, which holds positions only. GridofTKp(1) is the
     ''' side-view grid.
     ''' </summary>
-    Private GridofTKp() As GARDENIA_GRID                 '' グリッド番号
+    Private GridofTKp() As AEC_GRID                 '' グリッド番号
 
     Private Sub frmTKList_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Saved here and restored in Load, so the dialog reopens where it was closed.
@@ -214,7 +214,7 @@ Public Class frmTKList
     ''' Lays out the cross-beam grid with 20 rows, of which 10 fit in the visible height. Width is
     ''' 30 + 80 + 80 + 16 + 3 = 209 px and height is 40 + 10 x 16 + 3 = 203 px.
     ''' </summary>
-    Private Sub Set_GridofTK(ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_GridofTK(ByVal Grid As AEC_GRID)
         Dim xx, ysize, xsize As Integer
         '' 行数(10)
         Grid.Set_GridofRowCount_TxtAll(2)
@@ -258,14 +258,14 @@ Public Class frmTKList
         Next
 
         xsize = xsize + 16
-        Grid.GARDENIA_LineMenuFlag = True
+        Grid.AEC_LineMenuFlag = True
         Grid.Width = xsize + 3 : Grid.Height = ysize + 3 '' 枠線調整
         ' Setting and then clearing the selection leaves cell (0,0) current without showing a
         ' highlighted cell.
         Grid.CurrentCell = Grid.Item(0, 0)
         Grid.CurrentCell.Selected = False : Grid.CurrentRow.Selected = False
-        Grid.GARDENIA_LineNoFlag = True
-        Grid.GARDENIA_EnterFlg = True
+        Grid.AEC_LineNoFlag = True
+        Grid.AEC_EnterFlg = True
 
     End Sub
 
@@ -274,7 +274,7 @@ Public Class frmTKList
     ''' from Ns onward are blanked so values from the other direction do not remain. A value of n
     ''' &gt;= 0 picks the direction explicitly.
     ''' </summary>
-    Private Sub Set_GridofTK_Data(ByVal Grid As GARDENIA_GRID, ByVal n As Integer)
+    Private Sub Set_GridofTK_Data(ByVal Grid As AEC_GRID, ByVal n As Integer)
         Dim xx, ii As Integer
         ii = Cmb_gm001.SelectedIndex
         If n >= 0 Then
@@ -293,7 +293,7 @@ Public Class frmTKList
             Grid.Rows(xx).Cells(1).Value = ""
         Next
 
-        Grid.GARDENIA_RowCount = Blgdata.TK(TKN).TKh(ii).Ns
+        Grid.AEC_RowCount = Blgdata.TK(TKN).TKh(ii).Ns
 
     End Sub
 
@@ -302,7 +302,7 @@ Public Class frmTKList
     ''' this after the selection has already moved, and TKMoji still names the direction whose rows
     ''' the grid holds. If nothing matches, the loop leaves xx at Items.Count.
     ''' </summary>
-    Private Sub Get_GridofTK_Data(ByVal Grid As GARDENIA_GRID, ByVal n As Integer)
+    Private Sub Get_GridofTK_Data(ByVal Grid As AEC_GRID, ByVal n As Integer)
         Dim xx, ii, zz As Integer
         '' 項目数は主桁数分も含めること
         For xx = 0 To Cmb_gm001.Items.Count - 1
@@ -338,7 +338,7 @@ Public Class frmTKList
     ''' Same layout as Set_GridofTK. For Index 0 the load column is hidden, so the width is 30 + 80
     ''' + 16 + 3 = 129 px; Index 1 is 209 px.
     ''' </summary>
-    Private Sub Set_GridofTKpc(ByVal Index As Integer, ByVal Grid As GARDENIA_GRID)
+    Private Sub Set_GridofTKpc(ByVal Index As Integer, ByVal Grid As AEC_GRID)
         Dim xx, ysize, xsize As Integer
         '' 行数(10)
         Grid.Set_GridofRowCount_TxtAll(2)
@@ -386,15 +386,15 @@ Public Class frmTKList
         Next
 
         xsize = xsize + 16
-        Grid.GARDENIA_LineMenuFlag = True
+        Grid.AEC_LineMenuFlag = True
         Grid.Width = xsize + 3 : Grid.Height = ysize + 3 '' 枠線調整
         Grid.CurrentCell = Grid.Item(0, 0)
         Grid.CurrentCell.Selected = False : Grid.CurrentRow.Selected = False
-        Grid.GARDENIA_LineNoFlag = True
-        Grid.GARDENIA_EnterFlg = True
+        Grid.AEC_LineNoFlag = True
+        Grid.AEC_EnterFlg = True
     End Sub
 
-    Private Sub Set_GridofTKpc_Data(ByVal Grid As GARDENIA_GRID, ByVal Index As Integer)
+    Private Sub Set_GridofTKpc_Data(ByVal Grid As AEC_GRID, ByVal Index As Integer)
         Dim xx As Integer
         '' データを登録する
         For xx = 0 To Blgdata.TK(TKN).TKp(Index).Ns - 1
@@ -408,14 +408,14 @@ Public Class frmTKList
             Grid.Rows(xx).Cells(1).Value = ""
         Next
 
-        Grid.GARDENIA_RowCount = Blgdata.TK(TKN).TKp(Index).Ns
+        Grid.AEC_RowCount = Blgdata.TK(TKN).TKp(Index).Ns
     End Sub
 
     ''' <summary>
     ''' Index 0 counts rows by position alone, because its load column is hidden; Index 1 needs both
     ''' cells. Counting stops at the first gap, as in Get_GridofTK_Data.
     ''' </summary>
-    Private Sub Get_GridofTKpc_Data(ByVal Grid As GARDENIA_GRID, ByVal Index As Integer)
+    Private Sub Get_GridofTKpc_Data(ByVal Grid As AEC_GRID, ByVal Index As Integer)
         Dim xx, zz As Integer
 
         zz = 0
@@ -652,7 +652,7 @@ Public Class frmTKList
     ''' Redraws the whole cross-beam picture from the grid text rather than from Blgdata, so unsaved
     ''' edits show. A nonzero n adds a green marker for the cell at qGyo, qRet.
     ''' </summary>
-    Private Sub Draw_TK_H_Dat(ByVal Pic_bm As Graphics, ByVal Grid As GARDENIA_GRID, ByVal n As Integer)
+    Private Sub Draw_TK_H_Dat(ByVal Pic_bm As Graphics, ByVal Grid As AEC_GRID, ByVal n As Integer)
         Dim xx, ii, zz As Integer
         Dim xxx(), ppp(), Xd(), Pd() As Double
         Dim Ttij As Double, ttij2 As Double, rr As Double, rl As Double
@@ -823,7 +823,7 @@ Public Class frmTKList
     ''' Index 0 draws the front view with position lines only; Index 1 draws the side view with load
     ''' arrows. Positions are read from the grid text.
     ''' </summary>
-    Private Sub Draw_TK_P_Dat(ByVal Pic_bm As Graphics, ByVal Grid As GARDENIA_GRID, ByVal p As Integer, ByVal Index As Integer)
+    Private Sub Draw_TK_P_Dat(ByVal Pic_bm As Graphics, ByVal Grid As AEC_GRID, ByVal p As Integer, ByVal Index As Integer)
         Dim xx, ii, yy, zz As Integer
         Dim xxx(), ppp() As Double
         Dim Tkx As Double, Tky As Double, tkx1 As Double, tky1 As Double

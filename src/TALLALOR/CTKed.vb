@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 ''' <summary>
 ''' Holds one processing line: name, serial number, lengths, needle data Th and two 2×2 grids of
 ''' sequence data. sw = 0 selects Tkm; any other value selects Tks.

@@ -1,6 +1,6 @@
 Imports System.Math
 
-Namespace TALLALOR
+Namespace JBK_PC
 Module CalTool
     Public NodeX, NodeY As Double
 

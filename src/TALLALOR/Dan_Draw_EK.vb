@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Module Dan_Draw_EK
 
     'EK設備表描画データ定義

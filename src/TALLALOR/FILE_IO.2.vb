@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Module FILE_IO
 	
     ''' <summary>

@@ -1,11 +1,7 @@
 Option Strict Off
 Option Explicit On
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Module FILE_IO
-    Public RecentFile() As System.Windows.Forms.ToolStripMenuItem
-    Public FState As FormState
-    Public Const ThisApp As String = "PCJ_SI2"
-    Public Const ThisKey As String = "Recent Files"
 
     '-------------------------------------------------------------------------------
     Function SaveCheck() As Object

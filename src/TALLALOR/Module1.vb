@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Module FILE_IO
     Public Structure FormState
         Public CAL As Integer

@@ -1,6 +1,6 @@
 Imports System.IO
 
-Namespace TALLALOR
+Namespace JBK_PC
 Module basHaspCheck
 
 	'---------------------------------------------------------------------------------

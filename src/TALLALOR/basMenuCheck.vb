@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Module basMenuCheck
 
 	' Menu のチェック

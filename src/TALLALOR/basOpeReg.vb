@@ -1,5 +1,5 @@
 Imports Microsoft.Win32
-Namespace TALLALOR
+Namespace JBK_PC
 Module basOpeReg
 	'-------------------------------------------------------------------
 	'   機能    : レジストリ操作の機能を持つサブユーティン

@@ -1,5 +1,5 @@
 Imports System.IO
-Namespace TALLALOR
+Namespace JBK_PC
 Module basSentinelCheck
 
 	Public oSuperPro As Superpro

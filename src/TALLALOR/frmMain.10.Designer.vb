@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -15,12 +15,12 @@ Partial Class frmMain
     Friend WithEvents Bt_gm0300 As System.Windows.Forms.Button
     Friend WithEvents Label224 As System.Windows.Forms.Label
     Friend WithEvents Cmb_gm0300 As System.Windows.Forms.ComboBox
-    Friend WithEvents GridofT_Horo3 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofT_Horo2 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofT_Horo1 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofT_Horo0 As TALLALOR.AEC_GRID
+    Friend WithEvents GridofT_Horo3 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofT_Horo2 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofT_Horo1 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofT_Horo0 As JBK_PC.AEC_GRID
     Friend WithEvents Pic_gm0030 As System.Windows.Forms.PictureBox
-    Friend WithEvents GridofDoso As TALLALOR.AEC_GRID
+    Friend WithEvents GridofDoso As JBK_PC.AEC_GRID
     Friend WithEvents Bt_gm0512 As System.Windows.Forms.Button
     Friend WithEvents Bt_gm0511 As System.Windows.Forms.Button
     Friend WithEvents Bt_gm0510 As System.Windows.Forms.Button

@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 

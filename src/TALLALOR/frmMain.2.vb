@@ -3,15 +3,12 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 Imports Microsoft.Win32
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 	''' <summary>
 	''' Methods below take parameters with these names, which hide these arrays inside them.
 	''' </summary>
-	Dim Pic_bm() As Graphics
-	Dim Pic_gm() As PictureBox
-	Public GridofPile() As AEC_GRID
 
     Private Sub DrawKuiSunpo(ByVal Point1 As Integer, ByVal Point2 As Integer, ByVal Pic_bm As Graphics, ByVal Pic_gm As PictureBox)
         Dim i, j As Integer

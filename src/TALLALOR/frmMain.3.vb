@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 	

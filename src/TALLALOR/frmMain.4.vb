@@ -1,9 +1,7 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public Op_gm10() As System.Windows.Forms.RadioButton
-    Public Txt_gm10() As System.Windows.Forms.TextBox
 
     '----------------------------------------------------------------------------
     '機能：起点部断面図の上下線反転して表示する

@@ -1,23 +1,14 @@
 Imports VB = Microsoft.VisualBasic
 
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public Op_gm70() As RadioButton
-    Public Op_gm71() As RadioButton
 
-    Public Pnl_gm80() As Panel
-    Public Chk_gm80() As CheckBox
 
-    Public Mouse_sw As Integer
 
-    Public Mouse_xa As Integer, Mouse_ya As Integer
-    Public Mouse_xb As Integer, Mouse_yb As Integer
 
-    Public Mouse_kx As Double, Mouse_ky As Double
 
-    Public Disp_mode As Integer
 
     Private Sub Op_gm0700_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Op_gm0701.CheckedChanged, Op_gm0700.CheckedChanged
 

@@ -2,34 +2,16 @@ Imports System.Math
 Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "宣言部"
 
-    Public Pnl_Dmy80() As Panel
-    Public Pnl_Dmy81() As Panel
-    Public Pnt_Dmy80_HH() As Point '吊り位置指定(高さ方向配置器)
-    Public Pnt_Dmy80_HT() As Point
-    Public Pnt_Dmy81_HH() As Point '吊り位置指定(高さ方向配置器)
-    Public Pnt_Dmy81_HT() As Point
-    Public Pnt_Grid() As Point
-    Public GridofCombi() As AEC_GRID
-    Public Cmb_gm90() As ComboBox
 
-    Public Mse_sw As Integer            '//現在既に一度マウスで四角を描いているかいないかの判定用
-    Public Mse_xa As Integer            '//開始点x座標//GZ
-    Public Mse_ya As Integer            '//開始点y座標//GZ
-    Public Mse_xb As Integer            '//現在点x座標//GZ
-    Public Mse_yb As Integer            '//現在点y座標//GZ
 
-    Public Mse_kx As Double             '//開始点x座標//KZ
-    Public Mse_ky As Double             '//開始点y座標//KZ
 
-    Public Dsp_md As Integer            '//マウスの動作により図面表示位置を設定
 
-    Public Raver_DpEKSW As Boolean
 
 #End Region
 

@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -18,8 +18,8 @@ Partial Class frmMain
     Friend WithEvents Txt_gm0110 As System.Windows.Forms.TextBox
     Friend WithEvents Txt_gm0109 As System.Windows.Forms.TextBox
     Friend WithEvents Txt_gm0108 As System.Windows.Forms.TextBox
-    Friend WithEvents GridofTKNum1 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofTKNum0 As TALLALOR.AEC_GRID
+    Friend WithEvents GridofTKNum1 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofTKNum0 As JBK_PC.AEC_GRID
     Friend WithEvents Pic_gm0011 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox50 As System.Windows.Forms.GroupBox
     Friend WithEvents Txt_gm0120 As System.Windows.Forms.TextBox

@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Imports System
 
 
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

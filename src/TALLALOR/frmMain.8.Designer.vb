@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -21,13 +21,13 @@ Partial Class frmMain
     Friend WithEvents Bt_gm0202 As System.Windows.Forms.Button
     Friend WithEvents Bt_gm0201 As System.Windows.Forms.Button
     Friend WithEvents Bt_gm0200 As System.Windows.Forms.Button
-    Friend WithEvents GridofHoro1 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofHoro0 As TALLALOR.AEC_GRID
+    Friend WithEvents GridofHoro1 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofHoro0 As JBK_PC.AEC_GRID
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents Cmb_gm0200 As System.Windows.Forms.ComboBox
     Friend WithEvents Pic_gm0021 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
-    Friend WithEvents GridofHoroLen As TALLALOR.AEC_GRID
+    Friend WithEvents GridofHoroLen As JBK_PC.AEC_GRID
     Friend WithEvents Pic_gm0022 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox33 As System.Windows.Forms.GroupBox
@@ -56,7 +56,7 @@ Partial Class frmMain
     Friend WithEvents Txt_gm0208 As System.Windows.Forms.TextBox
     Friend WithEvents Txt_gm0207 As System.Windows.Forms.TextBox
     Friend WithEvents Txt_gm0206 As System.Windows.Forms.TextBox
-    Friend WithEvents GridofTKNum3 As TALLALOR.AEC_GRID
+    Friend WithEvents GridofTKNum3 As JBK_PC.AEC_GRID
 
 End Class
 End Namespace

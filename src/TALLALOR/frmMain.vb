@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 Imports System.Drawing.Printing
 Imports AecLicenseDotNet
 Imports System.Runtime.InteropServices.Marshal
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmRslt
     Inherits System.Windows.Forms.Form
 
@@ -36,10 +36,10 @@ Partial Class frmRslt
     Friend WithEvents Tab_P031 As System.Windows.Forms.TabPage
     Friend WithEvents Bt_Cancel031 As System.Windows.Forms.Button
     Friend WithEvents Bt_OK031 As System.Windows.Forms.Button
-    Friend WithEvents GridofRslt000 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofRslt002 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofRslt003 As TALLALOR.AEC_GRID
-    Friend WithEvents GridofRslt001 As TALLALOR.AEC_GRID
+    Friend WithEvents GridofRslt000 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofRslt002 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofRslt003 As JBK_PC.AEC_GRID
+    Friend WithEvents GridofRslt001 As JBK_PC.AEC_GRID
     Friend WithEvents Cmb_gm000 As System.Windows.Forms.ComboBox
     Friend WithEvents Cmb_gm001 As System.Windows.Forms.ComboBox
     Friend WithEvents Cmb_Edt000 As System.Windows.Forms.ComboBox

@@ -1,16 +1,10 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmRslt
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Row and column of the cell being edited.
     ''' </summary>
-    Public TGyo As Integer
-    Public TRet As Integer
-    Public Cmb_Genk() As ComboBox
-    Public Cmb_GnkP() As ComboBox
-    Public Cmb_Glst() As ComboBox
-    Public GridofGenk() As AEC_GRID
 
     Private Sub GridofRslt000_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridofRslt000.CellClick, GridofRslt001.CellClick, GridofRslt002.CellClick, GridofRslt003.CellClick
         Dim i As Integer

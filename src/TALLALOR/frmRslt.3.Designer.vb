@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmRslt
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "

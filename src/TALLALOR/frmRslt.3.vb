@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
     Partial Public Class frmRslt
         Inherits System.Windows.Forms.Form
 

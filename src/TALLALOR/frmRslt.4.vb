@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmRslt
     Inherits System.Windows.Forms.Form
 

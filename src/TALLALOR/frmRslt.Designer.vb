@@ -1,4 +1,4 @@
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Class frmRslt
     Inherits System.Windows.Forms.Form
 
@@ -83,8 +83,8 @@ Partial Class frmRslt
         Me.Bt_gm000 = New System.Windows.Forms.Button
         Me.Cmb_Edt000 = New System.Windows.Forms.ComboBox
         Me.Cmb_gm000 = New System.Windows.Forms.ComboBox
-        Me.GridofRslt002 = New TALLALOR.AEC_GRID
-        Me.GridofRslt000 = New TALLALOR.AEC_GRID
+        Me.GridofRslt002 = New JBK_PC.AEC_GRID
+        Me.GridofRslt000 = New JBK_PC.AEC_GRID
         Me.Bt_Cancel000 = New System.Windows.Forms.Button
         Me.Bt_OK000 = New System.Windows.Forms.Button
         Me.Tab_P001 = New System.Windows.Forms.TabPage
@@ -103,8 +103,8 @@ Partial Class frmRslt
         Me.Cmb_gm001 = New System.Windows.Forms.ComboBox
         Me.Bt_Cancel001 = New System.Windows.Forms.Button
         Me.Bt_OK001 = New System.Windows.Forms.Button
-        Me.GridofRslt003 = New TALLALOR.AEC_GRID
-        Me.GridofRslt001 = New TALLALOR.AEC_GRID
+        Me.GridofRslt003 = New JBK_PC.AEC_GRID
+        Me.GridofRslt001 = New JBK_PC.AEC_GRID
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.Tool_Bt1 = New System.Windows.Forms.ToolStripButton
         Me.Tool_Bt2 = New System.Windows.Forms.ToolStripButton
@@ -130,8 +130,8 @@ Partial Class frmRslt
         Me.Cmb_gm100 = New System.Windows.Forms.ComboBox
         Me.Bt_Cancel010 = New System.Windows.Forms.Button
         Me.Bt_OK010 = New System.Windows.Forms.Button
-        Me.GridofRslt100 = New TALLALOR.AEC_GRID
-        Me.GridofRslt102 = New TALLALOR.AEC_GRID
+        Me.GridofRslt100 = New JBK_PC.AEC_GRID
+        Me.GridofRslt102 = New JBK_PC.AEC_GRID
         Me.Tab_P011 = New System.Windows.Forms.TabPage
         Me.Bt_Sv003 = New System.Windows.Forms.Button
         Me.Bt_Rd003 = New System.Windows.Forms.Button
@@ -151,8 +151,8 @@ Partial Class frmRslt
         Me.Cmb_gm101 = New System.Windows.Forms.ComboBox
         Me.Bt_Cancel011 = New System.Windows.Forms.Button
         Me.Bt_OK011 = New System.Windows.Forms.Button
-        Me.GridofRslt103 = New TALLALOR.AEC_GRID
-        Me.GridofRslt101 = New TALLALOR.AEC_GRID
+        Me.GridofRslt103 = New JBK_PC.AEC_GRID
+        Me.GridofRslt101 = New JBK_PC.AEC_GRID
         Me.Tab_C002 = New System.Windows.Forms.TabControl
         Me.Tab_P020 = New System.Windows.Forms.TabPage
         Me.Bt_Sv004 = New System.Windows.Forms.Button
@@ -165,8 +165,8 @@ Partial Class frmRslt
         Me.Bt_gm205 = New System.Windows.Forms.Button
         Me.Bt_gm204 = New System.Windows.Forms.Button
         Me.Cmb_gm202 = New System.Windows.Forms.ComboBox
-        Me.GridofRslt106 = New TALLALOR.AEC_GRID
-        Me.GridofRslt104 = New TALLALOR.AEC_GRID
+        Me.GridofRslt106 = New JBK_PC.AEC_GRID
+        Me.GridofRslt104 = New JBK_PC.AEC_GRID
         Me.Bt_gm111 = New System.Windows.Forms.Button
         Me.Bt_gm110 = New System.Windows.Forms.Button
         Me.Bt_gm109 = New System.Windows.Forms.Button
@@ -190,16 +190,16 @@ Partial Class frmRslt
         Me.Cmb_gm103 = New System.Windows.Forms.ComboBox
         Me.Bt_Cancel021 = New System.Windows.Forms.Button
         Me.Bt_OK021 = New System.Windows.Forms.Button
-        Me.GridofRslt109 = New TALLALOR.AEC_GRID
-        Me.GridofRslt108 = New TALLALOR.AEC_GRID
-        Me.GridofRslt107 = New TALLALOR.AEC_GRID
-        Me.GridofRslt105 = New TALLALOR.AEC_GRID
+        Me.GridofRslt109 = New JBK_PC.AEC_GRID
+        Me.GridofRslt108 = New JBK_PC.AEC_GRID
+        Me.GridofRslt107 = New JBK_PC.AEC_GRID
+        Me.GridofRslt105 = New JBK_PC.AEC_GRID
         Me.Tab_C003 = New System.Windows.Forms.TabControl
         Me.Tab_P030 = New System.Windows.Forms.TabPage
         Me.Label13 = New System.Windows.Forms.Label
         Me.Bt_ShowList104 = New System.Windows.Forms.Button
-        Me.GridofRslt111 = New TALLALOR.AEC_GRID
-        Me.GridofRslt110 = New TALLALOR.AEC_GRID
+        Me.GridofRslt111 = New JBK_PC.AEC_GRID
+        Me.GridofRslt110 = New JBK_PC.AEC_GRID
         Me.Bt_gm119 = New System.Windows.Forms.Button
         Me.Bt_gm118 = New System.Windows.Forms.Button
         Me.Bt_gm117 = New System.Windows.Forms.Button
@@ -217,10 +217,10 @@ Partial Class frmRslt
         Me.Cmb_gm105 = New System.Windows.Forms.ComboBox
         Me.Bt_Cancel031 = New System.Windows.Forms.Button
         Me.Bt_OK031 = New System.Windows.Forms.Button
-        Me.GridofRslt115 = New TALLALOR.AEC_GRID
-        Me.GridofRslt114 = New TALLALOR.AEC_GRID
-        Me.GridofRslt113 = New TALLALOR.AEC_GRID
-        Me.GridofRslt112 = New TALLALOR.AEC_GRID
+        Me.GridofRslt115 = New JBK_PC.AEC_GRID
+        Me.GridofRslt114 = New JBK_PC.AEC_GRID
+        Me.GridofRslt113 = New JBK_PC.AEC_GRID
+        Me.GridofRslt112 = New JBK_PC.AEC_GRID
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.Tab_C000.SuspendLayout()

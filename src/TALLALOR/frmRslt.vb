@@ -2,55 +2,10 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 
-Namespace TALLALOR
+Namespace JBK_PC
 Partial Public Class frmRslt
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Bt_gm201 As System.Windows.Forms.Button
-    Friend WithEvents Bt_gm200 As System.Windows.Forms.Button
-    Friend WithEvents Bt_gm203 As System.Windows.Forms.Button
-    Friend WithEvents Bt_gm202 As System.Windows.Forms.Button
-    Friend WithEvents Cmb_gm201 As System.Windows.Forms.ComboBox
-    Friend WithEvents Bt_gm205 As System.Windows.Forms.Button
-    Friend WithEvents Bt_gm204 As System.Windows.Forms.Button
-    Friend WithEvents Cmb_gm202 As System.Windows.Forms.ComboBox
-    Friend WithEvents Bt_gm207 As System.Windows.Forms.Button
-    Friend WithEvents Bt_gm206 As System.Windows.Forms.Button
-    Friend WithEvents Cmb_gm203 As System.Windows.Forms.ComboBox
-    Friend WithEvents Bt_ShowList102 As System.Windows.Forms.Button
-    Friend WithEvents Bt_ShowList103 As System.Windows.Forms.Button
-    Friend WithEvents Bt_ShowList104 As System.Windows.Forms.Button
-    Friend WithEvents Bt_ShowList105 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Edit102 As System.Windows.Forms.Button
-    Friend WithEvents Cmb_Edt104 As System.Windows.Forms.ComboBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents Bt_Sv000 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Rd000 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Sv002 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Rd002 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Sv004 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Rd004 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Sv001 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Rd001 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Sv003 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Rd003 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Sv005 As System.Windows.Forms.Button
-    Friend WithEvents Bt_Rd005 As System.Windows.Forms.Button
 
 #Region "ターボ判定確認結果"
 
