@@ -11,6 +11,97 @@ Public Class frmHoroList
     Dim Pic_bm As Graphics
 
     ''' <summary>
+    ''' 構成寸法グリッド(入力テーブル)の書式設定。1列 11行で、行の並びは Set_Grid_HoroList_Data、
+    ''' Get_Grid_HoroList_Data、DrawHoro と同じ（上幅, 下幅, 桁高, 頂板部高さ, 頂板部ハンチ高さ,
+    ''' 中空部寸法1～6）。
+    ''' </summary>
+    Private Sub Set_Grid_HoroList(ByVal Grid As AEC_GRID)
+        Dim i As Integer
+        Dim Tate As Integer, Yoko As Integer
+
+        Grid.Set_GridofRowCount_TxtAll(1)
+        Grid.RowCount = 11
+        ' 確定した値は整数(mm)に整える
+        Grid.Set_KetaMoji(0, "##0", True)
+
+        Grid.Columns(0).HeaderText = "寸法(mm)"
+        Grid.Rows(0).HeaderCell.Value = "上幅"
+        Grid.Rows(1).HeaderCell.Value = "下幅"
+        Grid.Rows(2).HeaderCell.Value = "桁高"
+        Grid.Rows(3).HeaderCell.Value = "頂板部高さ"
+        Grid.Rows(4).HeaderCell.Value = "頂板部ハンチ高さ"
+        For i = 5 To 10
+            Grid.Rows(i).HeaderCell.Value = "中空部寸法" & CStr(i - 4)
+        Next i
+
+        Grid.RowHeadersWidth = 110
+        Grid.Columns(0).Width = 60
+        Grid.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Grid.ColumnHeadersHeight = 33
+
+        ' 110 + 60 + 2 = 172, the designer width. The height fits the 11 rows: 33 + 2 + 11 × 18 = 233.
+        Tate = Grid.ColumnHeadersHeight + 2
+        For i = 0 To Grid.Rows.Count - 1
+            Grid.Rows(i).Height = 18
+            Tate = Tate + Grid.Rows(i).Height
+        Next i
+        Yoko = Grid.RowHeadersWidth + 2
+        For i = 0 To Grid.Columns.Count - 1
+            Yoko = Yoko + Grid.Columns(i).Width
+        Next i
+        Grid.Width = Yoko
+        Grid.Height = Tate
+
+    End Sub
+
+    ''' <summary>
+    ''' PC鋼材グリッド(入力テーブル)の書式設定。列は X座標, Y座標, 鋼材径 で、Set_Grid_PCKList_Data
+    ''' と Get_Grid_PCKList_Data が同じ列順で読み書きする。鋼材は空の行に書き足すので、行は 30 行
+    ''' 用意し、登録済みの本数 Np がそれより多ければ Np 行にする。
+    ''' </summary>
+    Private Sub Set_Grid_PCKList(ByVal Grid As AEC_GRID)
+        Dim i As Integer
+        Dim Tate As Integer, Yoko As Integer
+
+        Grid.Set_GridofRowCount_TxtAll(3)
+        Grid.RowCount = 30
+        If Blgdata.Jobuko.PC.Horo(FHN).Np > Grid.RowCount Then Grid.RowCount = Blgdata.Jobuko.PC.Horo(FHN).Np
+        ' 確定した値は Set_Grid_PCKList_Data と同じ書式に整える
+        Grid.Set_KetaMoji(0, "##0.00", True)
+        Grid.Set_KetaMoji(1, "##0.00", True)
+        Grid.Set_KetaMoji(2, "#0.0", True)
+
+        Grid.Columns(0).HeaderText = "X座標(mm)"
+        Grid.Columns(1).HeaderText = "Y座標(mm)"
+        Grid.Columns(2).HeaderText = "鋼材径(mm)"
+        For i = 0 To Grid.Rows.Count - 1
+            Grid.Rows(i).HeaderCell.Value = CStr(i + 1)
+        Next i
+
+        Grid.RowHeadersWidth = 40
+        Grid.Columns(0).Width = 68
+        Grid.Columns(1).Width = 68
+        Grid.Columns(2).Width = 68
+        Grid.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Grid.ColumnHeadersHeight = 33
+
+        For i = 0 To Grid.Rows.Count - 1
+            Grid.Rows(i).Height = 18
+        Next i
+        ' 16 rows show at a time and the rest scroll, so the width keeps 18 pixels for the
+        ' vertical scroll bar: 40 + 2 + 3 × 68 + 18 = 264 wide and 33 + 2 + 16 × 18 = 323 high, the
+        ' designer size.
+        Tate = Grid.ColumnHeadersHeight + 2 + 16 * 18
+        Yoko = Grid.RowHeadersWidth + 2
+        For i = 0 To Grid.Columns.Count - 1
+            Yoko = Yoko + Grid.Columns(i).Width
+        Next i
+        Grid.Width = Yoko + 18
+        Grid.Height = Tate
+
+    End Sub
+
+    ''' <summary>
     ''' Grid rows map to PC slots in the order 0, 10, 7, 5, 4, 11, 12, 14, 15, 16, 17.
     ''' Get_Grid_HoroList_Data, DrawHoro and the OK check all rely on this same order.
     ''' </summary>

@@ -607,5 +607,13 @@ Public Class frmKuiSun
         End If
 
     End Sub
+    '編集画面-カタログ数値チェックボックスの状態を表示に反映
+    Private Sub Call_Chk_gm03_Click()
+
+        ' Setting Checked to the value it already has raises no CheckedChanged, so the data set-up
+        ' calls this to show the catalog combos or the text boxes for the state just read.
+        Call Chk_gm03_CheckedChanged(Chk_gm03, New System.EventArgs())
+
+    End Sub
 End Class
 End Namespace

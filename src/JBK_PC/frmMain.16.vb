@@ -35,6 +35,31 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub Bt_gm0401_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_gm0401.Click, Bt_gm0402.Click, Bt_gm0403.Click, Bt_gm0404.Click
+        Dim idx As Integer
+        ' Bt_gm0401 gives 401 - 401 = 0 (first) and Bt_gm0404 gives 3 (last). Bt_gm0400 is the
+        ' copy button, not a step.
+        idx = Val(Mid(sender.name, 7)) - 401
+        Select Case idx
+            Case 0  '最初
+                CmbNum4(0) = 0                                '杭列最初
+            Case 1  '前へ
+                CmbNum4(0) = CmbNum4(0) - 1
+                If CmbNum4(0) <= 0 Then
+                    CmbNum4(0) = 0
+                End If
+            Case 2  '次へ
+                CmbNum4(0) = CmbNum4(0) + 1
+                If CmbNum4(0) >= Cmb_gm0400.Items.Count - 1 Then
+                    CmbNum4(0) = Cmb_gm0400.Items.Count - 1
+                End If
+            Case 3  '最後
+                CmbNum4(0) = Cmb_gm0400.Items.Count - 1       '杭列最後
+        End Select
+        ' When the index changes, SelectedIndexChanged fires, which saves and reloads the grid.
+        Cmb_gm0400.SelectedIndex = CmbNum4(0)
+    End Sub
+
     Private Sub Bt_gm0400_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_gm0400.Click
         Dim i, j As Integer
         Dim ans As Integer
@@ -193,6 +218,32 @@ Partial Public Class frmMain
             Call Set_Grid_Doso_Data(GridofDoso)
             D_Moji(idx) = Cmb_gm50(idx).Text
         End If
+    End Sub
+
+    Private Sub Bt_gm0500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_gm0500.Click, Bt_gm0501.Click, Bt_gm0502.Click, Bt_gm0503.Click, _
+                                                                                                Bt_gm0504.Click, Bt_gm0505.Click, Bt_gm0506.Click, Bt_gm0507.Click
+        ' Bt_gm0500..0503 step Cmb_gm0500 (ti 0) and Bt_gm0504..0507 step Cmb_gm0501 (ti 1). For
+        ' example, Bt_gm0505 gives ai 5, combo 1, and 5 Mod 4 = 1 means step back one.
+        Dim ai As Integer = Val(Mid(sender.name, 7)) - 500
+        Dim ti As Integer = ai \ 4
+        Select Case ai Mod 4
+            Case 0  '最初
+                CmbNum5(ti) = 0
+            Case 1  '前へ
+                CmbNum5(ti) = CmbNum5(ti) - 1
+                If CmbNum5(ti) <= 0 Then
+                    CmbNum5(ti) = 0
+                End If
+            Case 2  '次へ
+                CmbNum5(ti) = CmbNum5(ti) + 1
+                If CmbNum5(ti) >= Cmb_gm50(ti).Items.Count - 1 Then
+                    CmbNum5(ti) = Cmb_gm50(ti).Items.Count - 1
+                End If
+            Case 3  '最後
+                CmbNum5(ti) = Cmb_gm50(ti).Items.Count - 1
+        End Select
+        ' The combo's own handler (Cmb_gm0500_SelectedIndexChanged) saves and reloads GridofDoso.
+        Cmb_gm50(ti).SelectedIndex = CmbNum5(ti)
     End Sub
     ''' <summary>
     ''' Recomputes every pile's base intersection and makes it Hyoko(1), the top of that pile's

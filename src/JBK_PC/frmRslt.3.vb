@@ -2,6 +2,12 @@ Namespace JBK_PC
 Partial Public Class frmRslt
     Inherits System.Windows.Forms.Form
 
+    ' 梁端の列番号：R = 0（Cells(0)）、L = 1（Cells(1)）
+    Private Const R As Integer = 0
+    Private Const L As Integer = 1
+    ' 鉄筋の段数の上限（TKDN(1, 2) の 3 段、Rows(3) から Rows(8)）
+    Private Const TANMAX As Integer = 3
+
     ''' <summary>
     ''' Fills result grid GridofGenk(Index) for beam n, one column per beam end. Index 0 shows
     ''' bending, 1 crack width, 2 and 3 shear; any other Index fills nothing, but the cells are

@@ -416,6 +416,41 @@ Public Class CTKed
         Return (0)
     End Function
 
+    '************************************************************************
+    '*
+    '* 載荷位置（T荷重の配列変化）
+    '*
+    '*  name  : TKPos
+    '*  input : j : 第１引数
+    '*          k : 第２引数
+    '*          m : 第３引数
+    '*          sw : 0 → DT_BLK     1 → DT_SUM
+    '*  output: なし
+    '*  return: 累加距離 Dpp の合計（E×P の合計）の絶対値が最大となる載荷位置 Qp
+    '*          （載荷位置がなければ 0）
+    '*
+    '************************************************************************
+    Public Function TKPos(ByVal j As Short, ByVal k As Short, ByVal m As Short, ByVal sw As Short) As Double
+        Dim n, p As Integer
+        Dim Sum, SumMax As Double
+        Dim Pos As Double
+
+        Pos = 0
+        SumMax = -1
+        For n = 0 To tkpNp(j, k, m, sw) - 1
+            Sum = 0
+            For p = 0 To TkpNt(j, k, m, n, sw) - 1
+                Sum = Sum + TkpDpp(j, k, m, n, p, sw)
+            Next p
+            If Math.Abs(Sum) > SumMax Then
+                SumMax = Math.Abs(Sum)
+                Pos = TkpQp(j, k, m, n, sw)
+            End If
+        Next n
+
+        Return (Pos)
+    End Function
+
 
     Public Sub New()
         ReDim Th(3)
@@ -426,5 +461,62 @@ Public Class CTKed
         Next
     End Sub
 End Class
+
+''' <summary>
+''' CTKed のプロパティの読み出し get_～ 。プロパティ X はそれ自身で get_X を定義するので、同じ名前
+''' をクラスの中に置けない。ここでは拡張メソッドとして置き、eTK(i).get_X(...) で X(...) の値を返す。
+''' </summary>
+Module CTKed_Get
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_tkpNp(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, ByVal m As Short, ByVal sw As Short) As Short
+        Return (TK.tkpNp(j, k, m, sw))              ' 載荷位置の個数
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_TkpNt(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, _
+                              ByVal m As Short, ByVal n As Short, ByVal sw As Short) As Short
+        Return (TK.TkpNt(j, k, m, n, sw))           ' 処理区間番号（作用数）
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_TkpQp(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, _
+                              ByVal m As Short, ByVal n As Short, ByVal sw As Short) As Double
+        Return (TK.TkpQp(j, k, m, n, sw))           ' 増幅係数（載荷位置）
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_TkpRp(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, _
+                              ByVal m As Short, ByVal n As Short, ByVal sw As Short) As Short
+        Return (TK.TkpRp(j, k, m, n, sw))           ' 増幅シグマ（針データの向き）
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_TkpDxx(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, _
+                               ByVal m As Short, ByVal n As Short, ByVal p As Short, ByVal sw As Short) As Double
+        Return (TK.TkpDxx(j, k, m, n, p, sw))       ' 区間距離（作用位置）
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_TkpDdx(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, _
+                               ByVal m As Short, ByVal n As Short, ByVal p As Short, ByVal sw As Short) As Double
+        Return (TK.TkpDdx(j, k, m, n, p, sw))       ' 区間距離（影響線値 E）
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_TkpDpp(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short, _
+                               ByVal m As Short, ByVal n As Short, ByVal p As Short, ByVal sw As Short) As Double
+        Return (TK.TkpDpp(j, k, m, n, p, sw))       ' 累加距離（E×P）
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_thNs(ByVal TK As CTKed, ByVal j As Short) As Short
+        Return (TK.thNs(j))                         ' 針データのノード数
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()> _
+    Public Function get_thDpp(ByVal TK As CTKed, ByVal j As Short, ByVal k As Short) As Double
+        Return (TK.thDpp(j, k))                     ' 針データの累加距離（作用荷重 P）
+    End Function
+End Module
 
 End Namespace

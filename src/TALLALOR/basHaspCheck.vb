@@ -10,14 +10,6 @@ Module basHaspCheck
 	'---------------------------------------------------------------------------------
 
 	' DLL for HASP
-	Public Declare Function HaspLogIn Lib "AECHSP32.DLL" (ByVal SeedCode As Integer, _
-	ByVal ProgramNum As Integer, ByVal pass1 As Integer, ByVal pass2 As Integer, _
-	ByVal RetValue1 As Integer, ByVal RetValue2 As Integer, _
-	ByVal RetValue3 As Integer, ByVal RetValue4 As Integer) As Integer
-	Public Declare Function HaspLogOut Lib "AECHSP32.DLL" (ByVal SeedCode As Integer, _
-	ByVal ProgramNum As Integer, ByVal pass1 As Integer, ByVal pass2 As Integer, _
-	ByVal RetValue1 As Integer, ByVal RetValue2 As Integer, _
-	ByVal RetValue3 As Integer, ByVal RetValue4 As Integer, ByVal LoginMode As Integer) As Integer
 
 	'	Constant for HaspLogIn
 	Private Const ProgramNumOld As Long = 77							' 旧ニフティプログラムナンバー

@@ -59,5 +59,22 @@ Module basMenuCheck
 	End Sub
 
 
+	'-------------------------------------------------------------------------------
+	'   機能    : 製品版の使用期限チェック
+	'             使用期限(LMDate)を過ぎていれば、評価版モードで動作させる
+	' 引数：  frm  メッセージの親フォーム
+	'---------------------------------------------------------------------------------
+	Public Sub Expiry_Msg(ByVal frm As Form)
+		Dim ToDay_ As Date
+
+		If SP_MODE = -1 Or Not IsDate(LMDate) Then Exit Sub
+		' TDDate is the licence service's date; without one the system date is used.
+		ToDay_ = If(IsDate(TDDate), CDate(TDDate), Now.Date)
+		If ToDay_ > CDate(LMDate) Then
+			MessageBox.Show(frm, "使用期限（" & Format(CDate(LMDate), "yyyy/MM/dd") & "）が過ぎています。", "ﾌﾟﾛﾃｸﾄｴﾗｰ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+			SP_MODE = -1
+		End If
+	End Sub
+
 End Module
 End Namespace

@@ -30,16 +30,16 @@ Partial Public Class frmMain
         ' With a single pile in this direction, only the overall P1 to P2 dimension is drawn.
         If Kui_P(1) > 1 Then
             For i = 1 To Kui_P(1)
-                Pic_bm.DrawLine(Pens.White, P1 + Y_Pos(i) * Scl, Q2 + 7, P1 + Y_Pos(i) * Scl, Q2 + 53)
+                Pic_bm.DrawLine(Pens.White, CSng(P1 + Y_Pos(i) * Scl), Q2 + 7, CSng(P1 + Y_Pos(i) * Scl), Q2 + 53)
                 ' Arrowheads are drawn only toward a neighbour at a different position, so a
                 ' zero-length span between coincident piles gets none.
                 If Y_Pos(i - 1) <> Y_Pos(i) Then
-                    Pic_bm.DrawLine(Pens.White, P1 + Y_Pos(i) * Scl, Q2 + 47, P1 + Y_Pos(i) * Scl - ay, Q2 + 47 + ax)
-                    Pic_bm.DrawLine(Pens.White, P1 + Y_Pos(i) * Scl, Q2 + 47, P1 + Y_Pos(i) * Scl - ay, Q2 + 47 - ax)
+                    Pic_bm.DrawLine(Pens.White, CSng(P1 + Y_Pos(i) * Scl), Q2 + 47, CSng(P1 + Y_Pos(i) * Scl - ay), Q2 + 47 + ax)
+                    Pic_bm.DrawLine(Pens.White, CSng(P1 + Y_Pos(i) * Scl), Q2 + 47, CSng(P1 + Y_Pos(i) * Scl - ay), Q2 + 47 - ax)
                 End If
                 If Y_Pos(i) <> Y_Pos(i + 1) Then
-                    Pic_bm.DrawLine(Pens.White, P1 + Y_Pos(i) * Scl, Q2 + 47, P1 + Y_Pos(i) * Scl + ay, Q2 + 47 + ax)
-                    Pic_bm.DrawLine(Pens.White, P1 + Y_Pos(i) * Scl, Q2 + 47, P1 + Y_Pos(i) * Scl + ay, Q2 + 47 - ax)
+                    Pic_bm.DrawLine(Pens.White, CSng(P1 + Y_Pos(i) * Scl), Q2 + 47, CSng(P1 + Y_Pos(i) * Scl + ay), Q2 + 47 + ax)
+                    Pic_bm.DrawLine(Pens.White, CSng(P1 + Y_Pos(i) * Scl), Q2 + 47, CSng(P1 + Y_Pos(i) * Scl + ay), Q2 + 47 - ax)
                 End If
                 Moji = Format$(Y_Pos(i) - Y_Pos(i - 1), "0.000")
                 Longes = Len(Moji)
@@ -94,14 +94,14 @@ Partial Public Class frmMain
         Pic_bm.DrawLine(Pens.White, P1 - 33, Q2, P1 - 33 - ax, Q2 - ay)
         If Kui_P(0) > 1 Then
             For i = 1 To Kui_P(0)
-                Pic_bm.DrawLine(Pens.White, P1 - 40, Q1 + T_Pos(i) * Scl, P1 - 7, Q1 + T_Pos(i) * Scl)
+                Pic_bm.DrawLine(Pens.White, P1 - 40, CSng(Q1 + T_Pos(i) * Scl), P1 - 7, CSng(Q1 + T_Pos(i) * Scl))
                 If T_Pos(i - 1) <> T_Pos(i) Then
-                    Pic_bm.DrawLine(Pens.White, P1 - 33, Q1 + T_Pos(i) * Scl, P1 - 33 + ax, Q1 + T_Pos(i) * Scl - ay)
-                    Pic_bm.DrawLine(Pens.White, P1 - 33, Q1 + T_Pos(i) * Scl, P1 - 33 - ax, Q1 + T_Pos(i) * Scl - ay)
+                    Pic_bm.DrawLine(Pens.White, P1 - 33, CSng(Q1 + T_Pos(i) * Scl), P1 - 33 + ax, CSng(Q1 + T_Pos(i) * Scl - ay))
+                    Pic_bm.DrawLine(Pens.White, P1 - 33, CSng(Q1 + T_Pos(i) * Scl), P1 - 33 - ax, CSng(Q1 + T_Pos(i) * Scl - ay))
                 End If
                 If T_Pos(i) <> T_Pos(i + 1) Then
-                    Pic_bm.DrawLine(Pens.White, P1 - 33, Q1 + T_Pos(i) * Scl, P1 - 33 + ax, Q1 + T_Pos(i) * Scl + ay)
-                    Pic_bm.DrawLine(Pens.White, P1 - 33, Q1 + T_Pos(i) * Scl, P1 - 33 - ax, Q1 + T_Pos(i) * Scl + ay)
+                    Pic_bm.DrawLine(Pens.White, P1 - 33, CSng(Q1 + T_Pos(i) * Scl), P1 - 33 + ax, CSng(Q1 + T_Pos(i) * Scl + ay))
+                    Pic_bm.DrawLine(Pens.White, P1 - 33, CSng(Q1 + T_Pos(i) * Scl), P1 - 33 - ax, CSng(Q1 + T_Pos(i) * Scl + ay))
                 End If
                 Moji = Format$(T_Pos(i) - T_Pos(i - 1), "0.000")
                 Longes = Len(Moji)

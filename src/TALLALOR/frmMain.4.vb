@@ -508,12 +508,12 @@ Partial Public Class frmMain
                 ' y(1) - 20 to the top edge, and the other rises from y(1) + 40 to the bottom
                 ' edge.
                 Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), y(1), CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) - 40 / 2))
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1), y(0) - 12 / 2 - 14 / 2 + ax, y(1) - ay)
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1), y(0) - 12 / 2 - 14 / 2 - ax, y(1) - ay)
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), y(1), CSng(y(0) - 12 / 2 - 14 / 2 + ax), y(1) - ay)
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), y(1), CSng(y(0) - 12 / 2 - 14 / 2 - ax), y(1) - ay)
 
                 Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 12 / 2 - 14 / 2), y(1) + 40)
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1) + 40 / 2, y(0) - 12 / 2 - 14 / 2 + ax, y(1) + 40 / 2 + ay)
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1) + 40 / 2, y(0) - 12 / 2 - 14 / 2 - ax, y(1) + 40 / 2 + ay)
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 12 / 2 - 14 / 2 + ax), CSng(y(1) + 40 / 2 + ay))
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 12 / 2 - 14 / 2 - ax), CSng(y(1) + 40 / 2 + ay))
 
             Else
                 If k2 = 0 Then
@@ -538,12 +538,12 @@ Partial Public Class frmMain
                 Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 40 / 2), CSng(y(1) + 40 / 2))
 
                 Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), y(1), CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) - 40 / 2))
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1), y(0) - 12 / 2 - 14 / 2 + ax, y(1) - ay)
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1), y(0) - 12 / 2 - 14 / 2 - ax, y(1) - ay)
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), y(1), CSng(y(0) - 12 / 2 - 14 / 2 + ax), y(1) - ay)
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), y(1), CSng(y(0) - 12 / 2 - 14 / 2 - ax), y(1) - ay)
 
                 Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 12 / 2 - 14 / 2), y(1) + 40)
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1) + 40 / 2, y(0) - 12 / 2 - 14 / 2 + ax, y(1) + 40 / 2 + ay)
-                Pic_bm.DrawLine(Pens.Cyan, y(0) - 12 / 2 - 14 / 2, y(1) + 40 / 2, y(0) - 12 / 2 - 14 / 2 - ax, y(1) + 40 / 2 + ay)
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 12 / 2 - 14 / 2 + ax), CSng(y(1) + 40 / 2 + ay))
+                Pic_bm.DrawLine(Pens.Cyan, CSng(y(0) - 12 / 2 - 14 / 2), CSng(y(1) + 40 / 2), CSng(y(0) - 12 / 2 - 14 / 2 - ax), CSng(y(1) + 40 / 2 + ay))
 
             End If
             Moji = "舗装厚"

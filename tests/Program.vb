@@ -1,0 +1,88 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once, as its own start does (the main form from My.Forms, loaded from the
+''' folder that holds the data files), on one UI thread that every test runs its steps on.
+''' Message boxes are answered from Answers (OK when empty) and their texts kept in Msgs.
+''' </summary>
+Public Module Program
+    Public Msgs As New List(Of String)
+    Public Answers As New Queue(Of DialogResult)
+    Public Main As frmMain
+    Private Invoker As Form
+    Private WithEvents Answerer As Windows.Forms.Timer
+
+    ''' <summary>Runs a step on the program's UI thread, the program started.</summary>
+    Public Sub UI(ByVal Stp As Action)
+        Start()
+        Dim Err As Exception = Nothing
+        Invoker.Invoke(New MethodInvoker(Sub()
+                                             Try
+                                                 Stp()
+                                             Catch ex As Exception
+                                                 Err = ex
+                                             End Try
+                                         End Sub))
+        If Err IsNot Nothing Then Throw New Exception(Err.Message, Err)
+    End Sub
+
+    ''' <summary>Lets pending window messages run (e.g. a modeless form's Load).</summary>
+    Public Sub Pump()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Gives the result of a step run on the UI thread.</summary>
+    Public Function UI(Of T)(ByVal Stp As Func(Of T)) As T
+        Dim Res As T
+        UI(Sub() Res = Stp())
+        Return Res
+    End Function
+
+    Private Sub Start()
+        SyncLock Msgs
+            If Invoker IsNot Nothing Then Exit Sub
+            Dim Ready As New ManualResetEvent(False)
+            Dim Th As New Thread(Sub()
+                                     Invoker = New Form
+                                     Dim h = Invoker.Handle
+                                     Answerer = New Windows.Forms.Timer With {.Interval = 50}
+                                     Answerer.Start()
+                                     Ready.Set()
+                                     Application.Run()
+                                 End Sub)
+            Th.SetApartmentState(ApartmentState.STA)
+            Th.IsBackground = True
+            Th.Start()
+            Ready.WaitOne()
+            Invoker.Invoke(New MethodInvoker(Sub()
+                                                 Directory.SetCurrentDirectory(Path.GetDirectoryName(GetType(frmMain).Assembly.Location))
+                                                 Dim MyProject = GetType(frmMain).Assembly.GetType("My.MyProject")
+                                                 Dim Forms = MyProject.GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                                                 Main = Forms.GetType().GetProperty("frmMain").GetValue(Forms)
+                                                 Main.Show()
+                                                 Application.DoEvents()
+                                             End Sub))
+        End SyncLock
+    End Sub
+
+    ''' <summary>Answers the program's message boxes and closes its modal forms that a test names.</summary>
+    Public CloseModal As New Queue(Of Action(Of Form))
+
+    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        Dim f As Form
+        For Each f In Application.OpenForms
+            If f.Modal Then
+                If f.GetType().Name = "MessageBoxForm" Then
+                    Msgs.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                    f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                ElseIf CloseModal.Count > 0 Then
+                    CloseModal.Dequeue()(f)
+                End If
+                Exit For
+            End If
+        Next f
+    End Sub
+End Module
