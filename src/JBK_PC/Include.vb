@@ -18,12 +18,10 @@ Module Include
     End Function
 
     ''' <summary>
-    ''' 文書 lpFile を、デスクトップでその種類に関連づけられたアプリケーションで開く。
-    ''' Windows では Process.Start（UseShellExecute、動詞 lpOperation）、それ以外（Mono の Linux
-    ''' など）ではデスクトップの opener（xdg-open）に渡す。相対パスは現在のフォルダ（lpDirectory
-    ''' があればそのフォルダ）から探し、区切りの "\" はこの OS の区切りに直す。
+    ''' 文書 lpFile を、デスクトップでその種類に関連づけられたアプリケーションで開く
+    ''' （Process.Start の UseShellExecute。Mono では xdg-open などに渡される）。
     ''' 戻り値は Windows の ShellExecute と同じく、成功で 32 を超える値、失敗で 31 以下
-    ''' （2:ファイルが見つからない、31:関連づけられたアプリケーションがない）。例外は出さない。
+    ''' （2:ファイルが見つからない、31:関連づけられたアプリケーションがない）。
     ''' </summary>
     Public Function ShellExecute(ByVal hWnd As Integer, _
                                  ByVal lpOperation As String, _
@@ -31,64 +29,18 @@ Module Include
                                  ByVal lpParameters As String, _
                                  ByVal lpDirectory As String, _
                                  ByVal nShowCmd As Integer) As Integer
-        Const SE_ERR_FNF As Integer = 2         'ファイルが見つからない
-        Const SE_ERR_NOASSOC As Integer = 31    '関連づけられたアプリケーションがない
-        Const SE_OK As Integer = 33             '成功（32 を超える値）
-        Dim fPath As String
-        Dim Opener As String = ""
+        Dim fPath As String = System.IO.Path.Combine(lpDirectory & "", lpFile & "").Replace("\"c, System.IO.Path.DirectorySeparatorChar)
         Dim psi As ProcessStartInfo
-        Dim pro As Process
 
-        If lpFile = "" Then Return SE_ERR_FNF
-        fPath = lpFile
-        ' URL（http:// など）はそのまま渡す
-        If InStr(fPath, "://") = 0 Then
-            If lpDirectory <> "" Then fPath = System.IO.Path.Combine(lpDirectory, fPath)
-            fPath = fPath.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
-            If Not System.IO.File.Exists(fPath) And Not System.IO.Directory.Exists(fPath) Then Return SE_ERR_FNF
-            fPath = System.IO.Path.GetFullPath(fPath)
-        End If
-
+        If Not System.IO.File.Exists(fPath) And Not System.IO.Directory.Exists(fPath) Then Return 2
         Try
-            If System.Environment.OSVersion.Platform = PlatformID.Win32NT Then
-                psi = New ProcessStartInfo(fPath)
-                psi.UseShellExecute = True
-                If lpOperation <> "" Then psi.Verb = lpOperation
-                If lpParameters <> "" Then psi.Arguments = lpParameters
-                ' SW_HIDE=0, SW_SHOWMINIMIZED=2, SW_SHOWMAXIMIZED=3, それ以外は通常表示
-                Select Case nShowCmd
-                    Case 0
-                        psi.WindowStyle = ProcessWindowStyle.Hidden
-                    Case 2, 6, 7
-                        psi.WindowStyle = ProcessWindowStyle.Minimized
-                    Case 3
-                        psi.WindowStyle = ProcessWindowStyle.Maximized
-                    Case Else
-                        psi.WindowStyle = ProcessWindowStyle.Normal
-                End Select
-                Process.Start(psi)
-                Return SE_OK
-            End If
-
-            ' Windows 以外：PATH にある xdg-open に渡す（なければ関連づけなし）
-            For Each PathDir As String In Split(System.Environment.GetEnvironmentVariable("PATH") & "", System.IO.Path.PathSeparator)
-                If PathDir <> "" AndAlso System.IO.File.Exists(System.IO.Path.Combine(PathDir, "xdg-open")) Then
-                    Opener = System.IO.Path.Combine(PathDir, "xdg-open")
-                    Exit For
-                End If
-            Next
-            If Opener = "" Then Return SE_ERR_NOASSOC
-            psi = New ProcessStartInfo(Opener, """" & fPath & """")
-            psi.UseShellExecute = False
-            pro = Process.Start(psi)
-            ' 関連づけられたアプリケーションがないと xdg-open はすぐに 0 以外で終わる。
-            ' アプリケーションが終わるまで戻らない opener もあるので、待つのは 2 秒まで。
-            If pro.WaitForExit(2000) Then
-                If pro.ExitCode <> 0 Then Return SE_ERR_NOASSOC
-            End If
-            Return SE_OK
+            psi = New ProcessStartInfo(System.IO.Path.GetFullPath(fPath), lpParameters & "")
+            psi.UseShellExecute = True
+            psi.Verb = lpOperation & ""
+            Process.Start(psi)
+            Return 33
         Catch ex As Exception
-            Return SE_ERR_NOASSOC
+            Return 31
         End Try
     End Function
 

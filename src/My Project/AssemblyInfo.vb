@@ -6,3 +6,4 @@ Imports System.Reflection
 <Assembly: AssemblyProduct("PC横桟橋上部工")>
 <Assembly: AssemblyVersion("3.0.0.0")>
 <Assembly: AssemblyFileVersion("3.0.0.0")>
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Tests")>
