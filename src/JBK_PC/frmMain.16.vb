@@ -561,10 +561,13 @@ Partial Public Class frmMain
         Next idx1
 
         ' UkehariPos = 0 takes the count from Num(1); any other value takes it from Num(0).
+        ' Box 23 shows the 受梁長 the total must match, the deck extent Data_Check takes.
         If Blgdata.Kihon.UkehariPos = 0 Then
             KNum = Blgdata.Num(1)
+            Txt_gm10(23).Text = Format(Blgdata.Kihon.B_Width, "#0.000")
         Else
             KNum = Blgdata.Num(0)
+            Txt_gm10(23).Text = Format(Blgdata.Kihon.B_Length, "#0.000")
         End If
 
         ' Example with KNum = 3, width 0.5, length 1, spacing 0.2, offset 0.1: 1 + 4 + 0.4 + 0.1 =

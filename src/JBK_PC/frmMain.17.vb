@@ -231,6 +231,8 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub GridofHoroLen_CurrentCellChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GridofHoroLen.CurrentCellChanged
+        ' The grid also reports a change to no current cell (e.g. when its window is created).
+        If GridofHoroLen.CurrentCell Is Nothing Then Exit Sub
         HGyo = Me.GridofHoroLen.CurrentCell.RowIndex + 1
         HRet = Me.GridofHoroLen.CurrentCell.ColumnIndex + 1
         DrawHoroLength(HGyo, HRet, GridofHoroLen, Pic_bm(5), Pic_gm(5))

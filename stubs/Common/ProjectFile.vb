@@ -10,8 +10,6 @@ Module PCJ_File
     Public SJIS As Text.Encoding = Text.Encoding.GetEncoding("Shift-JIS")
 
     '----- CAL_DATA / CAL_FILE（6行：タイトル、フォルダ、方向、検討位置、種類、n） -----
-    Public VB_TL As String
-    Public VB_FD As String
     Public VB_Hk As Integer     '検討方向 0:法線直角方向 1:法線平行方向
     Public VB_Po As Integer     '検討位置（HoT / HoH）
     Public VB_Ps As Integer     '0:受梁（受梁の方向） 1:主桁（ホロー桁）
@@ -22,7 +20,6 @@ Module PCJ_File
     ''' </summary>
     Public Class KuiDat
         Public length As Double
-        Public Keisya As Double
         Public Kuikei As Double
         Public Atsusa(1) As Double
         Public DosoNp As Integer
@@ -59,7 +56,6 @@ Module PCJ_File
     Public Y_Pos() As Double
     Public UkehariPos As Integer
     Public HoH, HoT As Integer
-    Public Num(1) As Integer
     Public Denki_Ritsu, Taiyo_Nensu, Denki_Nensu As Double
     Public FskNp() As Integer           '腐食（法線直角方向の列ごと）
     Public FskDVal(,) As Double
@@ -72,7 +68,6 @@ Module PCJ_File
     Public HTK_Pich(3) As Double
     Public HTK_Angl(3) As Double
     Public HTK_Cple(3) As Integer
-    Public HoroNum As Integer
     Public Horo_Aa(1), Horo_yu(1), Horo_yl(1), Horo_ep(1), Horo_Ii(1), Horo_wu(1), Horo_wl(1), Horo_wp(1) As Double
     Public H_Gnma, HDanse, YDanse As Double
     Public HoroCnt As Integer
@@ -146,8 +141,6 @@ Module PCJ_File
         Try
             s = IO.File.ReadAllLines(FileName, SJIS)
             If s.Length < 5 Then Return 1
-            VB_TL = s(0)
-            VB_FD = s(1)
             VB_Hk = Val(s(2))
             VB_Po = Val(s(3))
             VB_Ps = Val(s(4))
@@ -218,9 +211,9 @@ Module PCJ_File
         For i = 1 To KuiCount(1) + 1 : Y_Pos(i) = NextVal() : Next i
         UkehariPos = NextVal()
         Skip(1)                                 '桁丸めの方法
-        s = NextLine() : HoH = Fld(s, 0) : Num(1) = Fld(s, 3)
+        HoH = NextVal()
         Skip(1)
-        s = NextLine() : HoT = Fld(s, 0) : Num(0) = Fld(s, 3)
+        HoT = NextVal()
         Skip(1)
         Denki_Ritsu = NextVal()
         Taiyo_Nensu = NextVal()
@@ -253,7 +246,7 @@ Module PCJ_File
                 Kui(i, us) = New KuiDat
                 Skip(3)                         '杭の名称、杭種類×2
                 Kui(i, us).length = NextVal()
-                Kui(i, us).Keisya = NextVal()
+                Skip(1)                         '傾斜角
                 Kui(i, us).Kuikei = NextVal()
                 Kui(i, us).Atsusa(0) = NextVal()
                 Kui(i, us).Atsusa(1) = NextVal()
@@ -273,8 +266,7 @@ Module PCJ_File
 
         '----- ホロー桁 -----
         SeekHead("$ホロー桁")
-        HoroNum = NextVal()
-        Skip(1)
+        Skip(2)                                 '使用断面形状、断面寸法
         s = NextLine() : Horo_Aa(0) = Fld(s, 0) : Horo_yu(0) = Fld(s, 1) : Horo_yl(0) = Fld(s, 2) : Horo_ep(0) = Fld(s, 3) : Horo_Ii(0) = Fld(s, 4) : Horo_wu(0) = Fld(s, 5) : Horo_wl(0) = Fld(s, 6) : Horo_wp(0) = Fld(s, 7)
         s = NextLine() : Horo_Aa(1) = Fld(s, 0) : Horo_yu(1) = Fld(s, 1) : Horo_yl(1) = Fld(s, 2) : Horo_ep(1) = Fld(s, 3) : Horo_Ii(1) = Fld(s, 4) : Horo_wu(1) = Fld(s, 5) : Horo_wl(1) = Fld(s, 6) : Horo_wp(1) = Fld(s, 7)
         H_Gnma = NextVal()

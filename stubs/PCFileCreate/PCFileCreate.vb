@@ -127,9 +127,9 @@ Module PCFileCreate
         Gb = Nz(GanmaB(0, 0), 1.1)
 
         If VB_Ps = 0 Then
-            '受梁：幅 a(3)、高さ a(5)（m）
-            bw = Nz(MM(Uke_a(3)), 1000)
+            '受梁：高さ a(5)（m）。幅は入力に無いので高さと同じ正方形断面とする
             hh = Nz(MM(Uke_a(5)), 1000)
+            bw = hh
             gam = Nz(U_Gnma, 24.5)
             Bmx = Bm(0) : HTKb = 0
             Nin(0) = NS : Nin(1) = NS - 1
