@@ -30,6 +30,7 @@ Public Class AEC_GRID
     Private WithEvents LineMenu As New ContextMenuStrip
 
     Private KetaFmt As New Dictionary(Of Integer, String)
+    Private LeaveDone As Boolean                'CellLeave を先に起こした（基底からの CellLeave は起こさない）
 
     Public Sub New()
         LineMenu.Items.AddRange(New ToolStripItem() {Grid_Data_Del, Grid_Data_Ins, Grid_Data_CIs})
@@ -85,12 +86,31 @@ Public Class AEC_GRID
         Next r
     End Sub
 
+    '編集中のセルから移るときは、確定（CellEndEdit）より先に CellLeave を起こす。入力画面の CellLeave
+    'は編集中の値を調べて Err_Flg を立て、CellEndEdit がそれを見て値を戻す（Mono は確定を先に行う）。
+    Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, _
+            ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+        If Me.IsCurrentCellInEditMode AndAlso (columnIndex <> Me.CurrentCellAddress.X Or rowIndex <> Me.CurrentCellAddress.Y) Then
+            OnCellLeave(New DataGridViewCellEventArgs(Me.CurrentCellAddress.X, Me.CurrentCellAddress.Y))
+            LeaveDone = True
+        End If
+        Try
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        Finally
+            LeaveDone = False
+        End Try
+    End Function
+
     Protected Overrides Sub OnCellLeave(ByVal e As DataGridViewCellEventArgs)
+        If LeaveDone Then LeaveDone = False : Exit Sub
         Err_Flg = False
         MyBase.OnCellLeave(e)
     End Sub
 
+    '確定した値は、フォームの CellEndEdit が入力どおりの値を調べた後で（数値でなければその注意と
+    'リセット値）、列の書式に整える
     Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+        MyBase.OnCellEndEdit(e)
         Dim v As Object = Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         If KetaFmt.ContainsKey(e.ColumnIndex) AndAlso v IsNot Nothing AndAlso Trim(CStr(v)) <> "" Then
             Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Format(Val(v), KetaFmt(e.ColumnIndex))
@@ -98,7 +118,6 @@ Public Class AEC_GRID
         If v IsNot Nothing AndAlso CStr(v) <> "" AndAlso e.RowIndex >= AEC_RowCount Then
             Set_RowCount(e.RowIndex + 1)
         End If
-        MyBase.OnCellEndEdit(e)
         Err_Flg = False
     End Sub
 
@@ -116,6 +135,29 @@ Public Class AEC_GRID
         MyBase.OnCellFormatting(e)
     End Sub
 
+    '文字の描画：既定の描画は、行の高さに収まりきらない文字を描かない（Mono では 9pt の英数字が
+    '高さ 15～16 の行に収まらず、"0.000" も "杭長(m)" も消える）。文字セルと行見出しの文字は、
+    'セルの範囲に切り詰めて一行で描く。
+    Protected Overrides Sub OnCellPainting(ByVal e As DataGridViewCellPaintingEventArgs)
+        Dim Flg As TextFormatFlags = TextFormatFlags.SingleLine Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis
+        Dim Rct As Rectangle = Rectangle.Inflate(e.CellBounds, -2, 0)
+        MyBase.OnCellPainting(e)
+        If e.Handled Or e.RowIndex < 0 Or TypeOf e.FormattedValue IsNot String Or (e.PaintParts And DataGridViewPaintParts.ContentForeground) = 0 Then Exit Sub
+        If e.ColumnIndex >= 0 AndAlso (TypeOf Me.Rows(e.RowIndex).Cells(e.ColumnIndex) IsNot DataGridViewTextBoxCell OrElse Me.Rows(e.RowIndex).Cells(e.ColumnIndex).IsInEditMode) Then Exit Sub
+        Select Case e.CellStyle.Alignment
+            Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                Flg = Flg Or TextFormatFlags.Right
+            Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
+                Flg = Flg Or TextFormatFlags.HorizontalCenter
+        End Select
+        '行見出しは左端の行マーク（▶）の分をあける
+        If e.ColumnIndex < 0 Then Rct = New Rectangle(Rct.X + 12, Rct.Y, Rct.Width - 12, Rct.Height)
+        e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+        TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), e.CellStyle.Font, Rct, _
+            IIf((e.State And DataGridViewElementStates.Selected) <> 0, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), Flg)
+        e.Handled = True
+    End Sub
+
     '右クリック：行メニューの表示（フォームの MouseDown で個別に隠せる）
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
         If e.Button = MouseButtons.Right Then
@@ -127,7 +169,7 @@ Public Class AEC_GRID
     End Sub
 
     Private Sub LineMenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles LineMenu.Opening
-        e.Cancel = Not (Grid_Data_Del.Visible Or Grid_Data_Ins.Visible Or Grid_Data_CIs.Visible) Or Me.CurrentCell Is Nothing
+        e.Cancel = Not (Grid_Data_Del.Available Or Grid_Data_Ins.Available Or Grid_Data_CIs.Available) Or Me.CurrentCell Is Nothing
     End Sub
 
     Private Sub Grid_Data_Del_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Grid_Data_Del.Click
@@ -147,10 +189,11 @@ Public Class AEC_GRID
         Set_RowCount(AEC_RowCount + 1)
     End Sub
 
-    '行 r1 から r2 までを d 行ずらす
+    '行 r1 から r2 までを d 行ずらす。写し先を先に上書きしないよう r1 から -d の向きに順に写し、
+    'r2 がその向きになければ何もしない（末尾への挿入、末尾の行の削除）
     Private Sub Move_Rows(ByVal r1 As Integer, ByVal r2 As Integer, ByVal d As Integer)
         Dim r, c As Integer
-        For r = r1 To r2 Step IIf(r2 >= r1, 1, -1)
+        For r = r1 To r2 Step -d
             For c = 0 To Me.ColumnCount - 1
                 Me.Rows(r + d).Cells(c).Value = Me.Rows(r).Cells(c).Value
             Next c

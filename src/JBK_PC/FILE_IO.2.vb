@@ -316,9 +316,9 @@ Partial Module FILE_IO
         End If
     End Function
     ''' <summary>
-    ''' Splits at the last backslash, and FPath keeps it, e.g. "c:\Data\FileName.PCJ" gives
-    ''' "c:\Data\" and "FileName.PCJ". With no backslash, i ends at 0, FPath is "" and FName is the
-    ''' whole string.
+    ''' Splits at the last backslash (or slash, as the file dialogs give paths under Mono), and FPath
+    ''' keeps it, e.g. "c:\Data\FileName.PCJ" gives "c:\Data\" and "FileName.PCJ". With neither, i
+    ''' ends at 0, FPath is "" and FName is the whole string.
     ''' </summary>
     Public Sub GetFilePath(ByVal Moji As String, ByRef FPath As String, ByRef FName As String)
         Dim i As Integer
@@ -334,7 +334,7 @@ Partial Module FILE_IO
         End If
 
         For i = Len(Moji) To 1 Step -1
-            If Mid(Moji, i, 1) = "\" Then
+            If Mid(Moji, i, 1) = "\" Or Mid(Moji, i, 1) = "/" Then
                 Exit For
             End If
         Next i

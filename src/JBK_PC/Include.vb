@@ -19,7 +19,7 @@ Module Include
 
     ''' <summary>
     ''' 文書 lpFile を、デスクトップでその種類に関連づけられたアプリケーションで開く
-    ''' （Process.Start の UseShellExecute。Mono では xdg-open などに渡される）。
+    ''' （Process.Start の UseShellExecute。Unix（Mono）では文書を xdg-open に渡す）。
     ''' 戻り値は Windows の ShellExecute と同じく、成功で 32 を超える値、失敗で 31 以下
     ''' （2:ファイルが見つからない、31:関連づけられたアプリケーションがない）。
     ''' </summary>
@@ -35,6 +35,8 @@ Module Include
         If Not System.IO.File.Exists(fPath) And Not System.IO.Directory.Exists(fPath) Then Return 2
         Try
             psi = New ProcessStartInfo(System.IO.Path.GetFullPath(fPath), lpParameters & "")
+            ' Mono 6.6 以降は UseShellExecute で文書を xdg-open に渡さない（mono/mono#17204）ため、直接起動する。
+            If Environment.OSVersion.Platform = PlatformID.Unix Then psi = New ProcessStartInfo("xdg-open", """" & psi.FileName & """")
             psi.UseShellExecute = True
             psi.Verb = lpOperation & ""
             Process.Start(psi)

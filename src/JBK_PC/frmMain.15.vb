@@ -372,6 +372,9 @@ Partial Public Class frmMain
         Y_PrevP = 1
         PreKuiNum = 0                       '計算用杭本数比較用変数
 
+        ' A new project has no girders of its own; the previous project's count would run past the
+        ' standard table reread below.
+        HoroCstmNm = 0
         Read_Horo_Data_PCK(PCJ_PATH & "\HoroData.hro3")    '横梁データの読込
 
         'ユーザー定義横梁コンボの選択肢描画

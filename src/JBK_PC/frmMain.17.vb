@@ -458,7 +458,7 @@ Partial Public Class frmMain
             TK_FLG = 0
             Longes = GridofTKList.ContextMenuStrip.Left
             Longes = eventArgs.X
-            GridofTKList.ContextMenuStrip.Show()
+            ContextMenuStrip1.Show(Cursor.Position)
         End If
 
     End Sub

@@ -35,7 +35,6 @@ Partial Public Class frmMain
     '	履歴	: 2011.08.16
     '------------------------------------------------------------------------------------
     Private Sub Tab_P050_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tab_P050.Click
-        AddHandler Bt_gm0512.Click, AddressOf Bt_gm0512_Click
     End Sub
 
     '------------------------------------------------------------------------------------

@@ -181,6 +181,11 @@ Partial Public Class frmMain
                 Txt_gm20(9).Text = Format(Blgdata.Jobuko.PC.Bm(1).ykBh(1), "##0") '縦桁フランジ幅
                 Txt_gm20(10).Text = Format(Blgdata.Jobuko.PC.Bm(1).jkBh(0), "##0") '床組主桁フランジ幅
                 Txt_gm20(11).Text = Format(Blgdata.Jobuko.PC.Bm(1).jkBh(1), "##0") '縦桁フランジ幅
+                ' Set_Cmb_gm2_Horo refills the girder list from Blgdata and selects HoroNum.
+                ' Cmb_gm0200_SelectedIndexChanged then fills GridofHoro, draws the section and
+                ' writes boxes 16 and 17 from the chosen girder, so it runs before the saved H0
+                ' is shown in them below.
+                Call Set_Cmb_gm2_Horo(Blgdata.HoroNum) '上部工ラーメン数
                 For i = 0 To 1
                     Txt_gm20(i + 12).Text = Format(Blgdata.Jobuko.PC.YkoKeta.B0(i), "##0.000") 'B0(1),B0(2)
                     Txt_gm20(i + 14).Text = Format(Blgdata.Jobuko.PC.YkoKeta.B1(i), "##0.000") 'B1(1),B1(2)
@@ -192,11 +197,6 @@ Partial Public Class frmMain
                     Txt_gm20(i * 2 + 25).Text = Format(Blgdata.Jobuko.PC.HTK(i + 2).Pich, "##0") '桁下タイプ(ピッチ)
                     Cmb_gm20(i).SelectedIndex = Blgdata.Jobuko.PC.HTK(i + 2).TKei '桁下タイプ
                 Next i
-
-                ' Set_Cmb_gm2_Horo refills the girder list from Blgdata and selects HoroNum.
-                ' Cmb_gm0200_SelectedIndexChanged then fills GridofHoro, draws the section and
-                ' writes boxes 16 and 17 from the chosen girder, as when it is chosen by hand.
-                Call Set_Cmb_gm2_Horo(Blgdata.HoroNum) '上部工ラーメン数
 
                 ' The 桁長 grid in the mode of the 受梁 direction, its length check, its width and
                 ' its drawing.
@@ -492,10 +492,13 @@ Partial Public Class frmMain
         ' (Trans_Th, read where a placement is reversed). Only the loads checked in List_gm0600
         ' (検討する) that have 受梁 loads are listed. The placements on each influence line
         ' (Tkm/Tks, one list per 全幅/全長, 正/負, 着目位置 CmbNz and M/S) come in no file any
-        ' reader parses, so each list is sized to the points read from cj_mmm.csv and left with
-        ' no placement. eTK(etkNm) is one spare empty load, so eTK(Cmb90(5)) always exists.
+        ' reader parses; they are worked out below from the wheels and the lines read from
+        ' cj_mmm.csv (M) and cj_sss.csv (S). eTK(etkNm) is one spare empty load, so
+        ' eTK(Cmb90(5)) always exists.
         Dim i, k As Integer
-        Dim j, h, f, sw, n, Nz As Short
+        Dim j, h, f, sw, n, Nz, m, r, w, p As Short
+        Dim L As Pir_zahyo
+        Dim xe, ye As Double
 
         etkNm = 0
         For i = 1 To Blgdata.TKNum
@@ -538,7 +541,55 @@ Partial Public Class frmMain
             Next h
         Next k
 
+        ' 載荷位置: with the wheels as given (Rp 0, Th(h)) and reversed (Rp 1, Th(h + 2)), each
+        ' wheel in turn stands at the largest (正) or smallest (負) ordinate of line m. Qp is
+        ' where the load begins, Dxx = Qp + DDx where each wheel stands, Ddx the ordinate E there
+        ' (0 off the line) and Dpp = E × P, the values frmTKPosList lists.
+        For k = 0 To etkNm - 1
+            For h = 0 To 1
+                n = eTK(k).get_thNs(h)
+                For sw = 0 To 1
+                    For m = 0 To Nz - 1
+                        If m < Jzh(sw).Nzp Then L = Jzh(sw).zp(m) Else L = Jzh(sw).zi(m - Jzh(sw).Nzp)
+                        For f = 0 To 1
+                            xe = 0 : ye = 0
+                            For i = 0 To L.np - 1
+                                If (f = 0 And L.Y(i) > ye) Or (f = 1 And L.Y(i) < ye) Then xe = L.X(i) : ye = L.Y(i)
+                            Next i
+                            ' A line with no ordinate of this sign gets no placement.
+                            If ye = 0 Then Continue For
+                            eTK(k).RedimTkp(h, f, m, 2 * n, sw)
+                            For r = 0 To 1
+                                For w = 1 To n
+                                    j = r * n + w - 1
+                                    eTK(k).TkpQp(h, f, m, j, sw) = xe - eTK(k).thDdx(h + 2 * r, w)
+                                    eTK(k).TkpRp(h, f, m, j, sw) = r
+                                    eTK(k).TkpNt(h, f, m, j, sw) = n
+                                    For p = 0 To n - 1
+                                        eTK(k).TkpDxx(h, f, m, j, p, sw) = eTK(k).TkpQp(h, f, m, j, sw) + eTK(k).thDdx(h + 2 * r, p + 1)
+                                        eTK(k).TkpDdx(h, f, m, j, p, sw) = EK_Val(L, eTK(k).TkpDxx(h, f, m, j, p, sw))
+                                        eTK(k).TkpDpp(h, f, m, j, p, sw) = eTK(k).TkpDdx(h, f, m, j, p, sw) * eTK(k).thDpp(h + 2 * r, p + 1)
+                                    Next p
+                                Next w
+                            Next r
+                        Next f
+                    Next m
+                Next sw
+            Next h
+        Next k
+
     End Sub
+
+    ''影響線 L の位置 x の縦距（線の外は 0）
+    Private Function EK_Val(ByVal L As Pir_zahyo, ByVal x As Double) As Double
+        Dim i As Integer
+        For i = 0 To L.np - 2
+            If x >= L.X(i) And x <= L.X(i + 1) And L.X(i + 1) > L.X(i) Then
+                Return L.Y(i) + (L.Y(i + 1) - L.Y(i)) * (x - L.X(i)) / (L.X(i + 1) - L.X(i))
+            End If
+        Next i
+        Return 0
+    End Function
 
 End Class
 End Namespace

@@ -20,8 +20,10 @@ Partial Public Class frmMain
         If KuiData2(0).KRow(kuiNum(0)).Fsk.Np > 0 Then
             For i = 1 To KuiData2(0).KRow(kuiNum(0)).Fsk.Np
                 Grid.Rows(i - 1).HeaderCell.Value = CStr(i)
-                ' Only LvSW = 1 has its own label. Both 0 and 2 are shown as 直接入力.
-                If KuiData2(0).KRow(kuiNum(0)).Fsk.LvSW(i) = 1 Then
+                ' LvSW 2 is 上部工下端, 1 仮想地表面 and 0 直接入力, as Get_Grid_Fsk_Data reads them back.
+                If KuiData2(0).KRow(kuiNum(0)).Fsk.LvSW(i) = 2 Then
+                    Grid.Rows(i - 1).Cells(0).Value = "上部工下端"
+                ElseIf KuiData2(0).KRow(kuiNum(0)).Fsk.LvSW(i) = 1 Then
                     Grid.Rows(i - 1).Cells(0).Value = "仮想地表面"
                 Else
                     Grid.Rows(i - 1).Cells(0).Value = "直接入力"

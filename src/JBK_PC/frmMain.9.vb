@@ -425,6 +425,10 @@ Partial Public Class frmMain
     Private Sub Get_Grid_Doso_Data(ByVal Grid As AEC_GRID)
         Dim i, Np As Integer
 
+        ' Index 0 means no pile is shown yet: the file jobs reset KuHNum and kuiNum to 0, and the
+        ' grid still holds the previous project's layers, so nothing is written back (as in
+        ' Get_Grid_KuiSun_Data).
+        If KuHNum(0) = 0 Or kuiNum(3) = 0 Then Exit Sub
         Grid.EndEdit()
         '---------------- 行数をcheックする
         Np = 0

@@ -78,10 +78,11 @@ Partial Module FILE_IO
         Else '過去に「ファイル」サブメニュー下に追加している
             AppSets = GetAllSettings(ThisApp, ThisKey)
             For lc = 0 To UBound(AppSets)
-                ' Column 1 of each GetAllSettings row holds the stored value. Menu items start at
-                ' index 1.
-                RecentFile(lc + 1).Text = AppSets(lc, 1)
-                RecentFile(lc + 1).Visible = True
+                ' Column 0 of each GetAllSettings row holds the key "RecentFileN" and column 1 its
+                ' value, which goes to menu item N (items start at index 1). N is taken from the key
+                ' because the rows need not come in key order (under Mono they do not).
+                RecentFile(Val(Mid(AppSets(lc, 0), 11))).Text = AppSets(lc, 1)
+                RecentFile(Val(Mid(AppSets(lc, 0), 11))).Visible = True
             Next
         End If
     End Sub

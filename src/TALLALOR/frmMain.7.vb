@@ -698,6 +698,7 @@ Partial Public Class frmMain
         Help(3, 1) = "第２タブ（ホロー桁_桁長_）.htm"
         Help(3, 2) = "第３タブ（横桁・連結部）.htm"
         Help(3, 3) = "第４タブ（PC鋼材・プレストレス）.htm"
+        Help(4, 0) = "主桁.htm"
         Help(5, 0) = "土質条件.htm"
         Help(6, 0) = "第１タブ（他外力１）.htm"
         Help(6, 1) = "第２タブ（他外力２）.htm"

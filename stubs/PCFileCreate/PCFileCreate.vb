@@ -371,7 +371,7 @@ Module PCFileCreate
                     T.Add(Ln(Mb(k).HKei, Mb(k).HAw))
                     T.Add(Ln(0, 0))
                     T.Add(Ln(r.Vd, r.Md))
-                    T.Add(Ln(r.Ts, r.Ts))
+                    T.Add(Ln(0.68 * fcd * bw, r.Ts))
                     T.Add(Ln(1, r.x, 0.0035 * (r.d - r.x) / r.x))
                     T.Add(Ln(r.Mu, r.Ratio))
                     T.Add(Ln(r.Bd, r.Bp, r.Bn))
@@ -424,7 +424,7 @@ Module PCFileCreate
                         r = Mb(k).Sd(l)
                         Add_Bars(T, r)
                         T.Add(Ln(Mb(k).HKei, Mb(k).HAw))
-                        T.Add(Ln(r.Ts, r.Ts))
+                        T.Add(Ln(0.68 * fcd * bw, r.Ts))
                         T.Add(Ln(1, r.x, 0.0035 * (r.d - r.x) / r.x))
                         T.Add(Ln(r.Bd, r.Bp, r.Bn))
                         For m = 0 To 1

@@ -1,0 +1,319 @@
+Imports System.Reflection
+
+''' <summary>
+''' The input screens 土質条件, 他外力, 模式図, 計算条件, 限界状態 and the status-bar guidance, through
+''' frmMain as the program sets it up.
+''' </summary>
+Public Class Input2Tests
+
+    ''' <summary>Raises a control's event as the UI does (Leave, Enter, Click).</summary>
+    Friend Shared Sub Fire(ByVal c As Object, ByVal Ev As String, Optional ByVal e As EventArgs = Nothing)
+        c.GetType().GetMethod("On" & Ev, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Types into a text box and leaves it.</summary>
+    Friend Shared Sub Type(ByVal t As TextBox, ByVal s As String)
+        Fire(t, "Enter")
+        t.Text = s
+        Fire(t, "Leave")
+    End Sub
+
+    ''' <summary>
+    ''' A new project (新規, answering No to a save prompt) laid out on 基本条件 as typed: 20 m by
+    ''' 10 m, 3 rows of 4 piles.
+    ''' </summary>
+    Friend Shared Sub NewDeck()
+        Answers.Enqueue(DialogResult.No)
+        Main.MenuItem_New.PerformClick()
+        Answers.Clear()
+        Type(Main.Txt_gm0001, "20")
+        Type(Main.Txt_gm0002, "10")
+        Type(Main.Txt_gm0010, "3")
+        Type(Main.Txt_gm0011, "4")
+    End Sub
+
+    ''' <summary>Types into a grid cell as the user does: edit, type, leave the edit.</summary>
+    Friend Shared Sub TypeCell(ByVal g As DataGridView, ByVal r As Integer, ByVal c As Integer, ByVal s As String)
+        g.CurrentCell = g.Rows(r).Cells(c)
+        g.BeginEdit(True)
+        g.EditingControl.Text = s
+        g.EndEdit()
+    End Sub
+
+    <Fact>
+    Public Sub SoilLayersTypedPerPileAreKeptAndShownAgain()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt6.PerformClick()
+               TypeCell(Main.GridofDoso, 0, 0, "-2.5")
+               TypeCell(Main.GridofDoso, 0, 5, "10")
+               TypeCell(Main.GridofDoso, 1, 0, "-8")
+               TypeCell(Main.GridofDoso, 1, 5, "20")
+               Main.Cmb_gm0501.SelectedIndex = 1
+               Assert.Equal("", CStr(Main.GridofDoso.Rows(0).Cells(0).Value))
+               Main.Tool_Bt7.PerformClick()
+               Main.Tool_Bt6.PerformClick()
+               Main.Cmb_gm0501.SelectedIndex = 0
+               Assert.Equal("-8.000", CStr(Main.GridofDoso.Rows(1).Cells(0).Value))
+               With KuiData2(1).KRow(1).Doso
+                   Assert.Equal(2, .Np)
+                   Assert.Equal(-2.5, .Hyoko(1))
+                   Assert.Equal(20.0, .N0(2))
+                   Assert.Equal(1, .khCal(1))
+               End With
+           End Sub)
+    End Sub
+    <Fact>
+    Public Sub SoilCopiesGoToThePilesOfTheRowOrToEveryRowAfterYes()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt6.PerformClick()
+               TypeCell(Main.GridofDoso, 0, 0, "-2.5")
+               TypeCell(Main.GridofDoso, 1, 0, "-8")
+               TypeCell(Main.GridofDoso, 1, 1, "30")
+               ' 法線直角方向一括コピー: the other piles of the row, each keeping its own top.
+               Answers.Enqueue(DialogResult.Yes)
+               Main.Bt_gm0511.PerformClick()
+               With KuiData2(1).KRow(4).Doso
+                   Assert.Equal(2, .Np)
+                   Assert.Equal(30.0, .C0(2))
+                   Assert.Equal(0.0, .Hyoko(1))
+               End With
+               ' 法線平行方向一括コピー: No copies nothing, Yes copies the row to every row.
+               Answers.Enqueue(DialogResult.No)
+               Main.Bt_gm0510.PerformClick()
+               Assert.Equal(0, KuiData2(3).KRow(1).Doso.Np)
+               Answers.Enqueue(DialogResult.Yes)
+               Main.Bt_gm0510.PerformClick()
+               Assert.Equal(-2.5, KuiData2(3).KRow(1).Doso.Hyoko(1))
+               Assert.Equal(30.0, KuiData2(3).KRow(4).Doso.C0(2))
+           End Sub)
+    End Sub
+
+    ''' <summary>The number of handlers a control's event holds.</summary>
+    Friend Shared Function Handlers(ByVal c As Control, ByVal Ev As String) As Integer
+        Dim f = GetType(Control).GetField("Event" & Ev, BindingFlags.NonPublic Or BindingFlags.Static)
+        If f Is Nothing Then f = GetType(Control).GetField(Ev & "Event", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim l = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c), System.ComponentModel.EventHandlerList)
+        Return l(f.GetValue(Nothing)).GetInvocationList().Length
+    End Function
+
+    <Fact>
+    Public Sub GroundSurfaceIsComputedForEveryPileOnceAClick()
+        UI(Sub()
+               NewDeck()
+               ' 設計水深 前面/背面 and 法勾配 開始/終点; the piles stand at 0.5, 3.5, 6.5 and 9.5 m.
+               Type(Main.Txt_gm0006, "-5")
+               Type(Main.Txt_gm0007, "-9")
+               Type(Main.Txt_gm0008, "2")
+               Type(Main.Txt_gm0009, "8")
+               Main.Tool_Bt6.PerformClick()
+               Fire(Main.Tab_P050, "Click")
+               Fire(Main.Tab_P050, "Click")
+               Assert.Equal(1, Handlers(Main.Bt_gm0512, "Click"))
+               Main.Bt_gm0512.PerformClick()
+               Assert.Equal("-5.000", CStr(Main.GridofDoso.Rows(0).Cells(0).Value))
+               Assert.Equal(-5.0, KuiData2(2).KRow(1).Doso.Hyoko(1))
+               Assert.Equal(-7.0, KuiData2(2).KRow(4).Doso.Hyoko(1))
+               Assert.Equal(1, KuiData2(2).KRow(4).Doso.Np)
+           End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Fills frmTKList as the user does: name and sizes, the main-girder positions (front) and
+    ''' loads (side), the cross-beam loads of 全幅方向 and, after &gt;, of 全長方向; then OK.
+    ''' </summary>
+    Friend Shared Sub FillLoad(ByVal d As frmTKList, ByVal Name As String)
+        d.Tab_C001.SelectedIndex = 0
+        Type(d.Txt_gm003, Name)
+        Type(d.Txt_gm004, "2.5")
+        Type(d.Txt_gm005, "10")
+        TypeCell(d.GridofTKLpc00, 0, 0, "0.5")
+        TypeCell(d.GridofTKLpc00, 1, 0, "2")
+        TypeCell(d.GridofTKLpc01, 0, 0, "1")
+        TypeCell(d.GridofTKLpc01, 0, 1, "100")
+        TypeCell(d.GridofTKLpc01, 1, 0, "5")
+        TypeCell(d.GridofTKLpc01, 1, 1, "120")
+        d.Tab_C001.SelectedIndex = 1
+        TypeCell(d.GridofTKLst, 0, 0, "0.3")
+        TypeCell(d.GridofTKLst, 0, 1, "50")
+        TypeCell(d.GridofTKLst, 1, 0, "2.1")
+        TypeCell(d.GridofTKLst, 1, 1, "70")
+        d.Bt_gm1.PerformClick()
+        TypeCell(d.GridofTKLst, 0, 0, "9")
+        TypeCell(d.GridofTKLst, 0, 1, "60")
+        d.Bt_OK1.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub MovingLoadAddedInFrmTKListIsListedAndKept()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               CloseModal.Enqueue(Sub(f) FillLoad(f, "T25"))
+               Main.Bt_gm0610.PerformClick()
+               Main.Tool_Bt6.PerformClick()
+               Main.Tool_Bt7.PerformClick()
+               Assert.Equal("T25", CStr(Main.GridofTKList.Rows(0).Cells(0).Value))
+               Assert.True(Main.List_gm0600.GetItemChecked(0))
+               Assert.Equal(1, Blgdata.TKNum)
+               With Blgdata.TK(1)
+                   Assert.Equal(10.0, .TK_leng(1))
+                   Assert.Equal(2, .TKp(0).Ns)
+                   Assert.Equal(120.0, .TKp(1).Dpp(2))
+                   Assert.Equal(2, .TKh(0).Ns)
+                   Assert.Equal(70.0, .TKh(0).Dpp(2))
+                   Assert.Equal(1, .TKh(1).Ns)
+                   Assert.Equal(9.0, .TKh(1).DDx(1))
+               End With
+           End Sub)
+    End Sub
+
+    ''' <summary>A right click on a row of the moving-load list, which opens its menu.</summary>
+    Friend Shared Sub RightClick(ByVal Row As Integer)
+        Main.GridofTKList.CurrentCell = Main.GridofTKList.Rows(Row).Cells(0)
+        Fire(Main.GridofTKList, "CellMouseDown", New DataGridViewCellMouseEventArgs(0, Row, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
+    End Sub
+
+    <Fact>
+    Public Sub MovingLoadMenuCopiesPastesEditsAndDeletes()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               CloseModal.Enqueue(Sub(f) FillLoad(f, "T25"))
+               Main.Bt_gm0610.PerformClick()
+               RightClick(0)
+               Assert.True(Main.ContextMenuStrip1.Visible)
+               Assert.False(Main.Menu_TK_Pst.Enabled)
+               Main.Menu_TK_Cpy.PerformClick()
+               RightClick(1)
+               Assert.False(Main.Menu_TK_Edt.Enabled)
+               Main.Menu_TK_Pst.PerformClick()
+               Assert.Equal(2, Blgdata.TKNum)
+               Assert.Equal("T25", CStr(Main.GridofTKList.Rows(1).Cells(0).Value))
+               ' The pasted load has loads of its own.
+               Blgdata.TK(2).TKh(0).Dpp(1) = 55
+               Assert.Equal(50.0, Blgdata.TK(1).TKh(0).Dpp(1))
+               ' 編集 then キャンセル keeps the load as it was.
+               RightClick(1)
+               CloseModal.Enqueue(Sub(f)
+                                      Dim d As frmTKList = f
+                                      d.Tab_C001.SelectedIndex = 0
+                                      Type(d.Txt_gm003, "X")
+                                      d.Bt_Cancel0.PerformClick()
+                                  End Sub)
+               Main.Menu_TK_Edt.PerformClick()
+               Assert.Equal("T25", Blgdata.TK(2).Name)
+               Assert.Equal(55.0, Blgdata.TK(2).TKh(0).Dpp(1))
+               ' 削除: Cancel keeps it, OK drops it.
+               RightClick(0)
+               Answers.Enqueue(DialogResult.Cancel)
+               Main.Menu_TK_Del.PerformClick()
+               Assert.Equal(2, Blgdata.TKNum)
+               Main.Menu_TK_Del.PerformClick()
+               Assert.Equal(1, Blgdata.TKNum)
+               Assert.Equal(55.0, Blgdata.TK(1).TKh(0).Dpp(1))
+               Assert.Equal("", CStr(Main.GridofTKList.Rows(1).Cells(0).Value))
+               Main.ContextMenuStrip1.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpliftCoefficientsAreSetInFrmPYatOnOkOnly()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               Assert.False(Main.Bt_gm0600.Enabled)
+               Main.Op_gm0600.Checked = True
+               Main.Op_gm0604.Checked = True
+               Assert.True(Main.Bt_gm0600.Enabled)
+               Dim PY = Function() If(Blgdata.Kihon.S_Hoko = 0, Blgdata.GPow.PYht, Blgdata.GPow.PYhh)
+               Dim n As Integer = UBound(PY())
+               CloseModal.Enqueue(Sub(f)
+                                      Dim d As frmPYat = f
+                                      Assert.Equal(n, d.GridofPYat.RowCount)
+                                      TypeCell(d.GridofPYat, 0, 0, "1.5")
+                                      TypeCell(d.GridofPYat, n - 1, 0, "0.8")
+                                      d.Bt_OK.PerformClick()
+                                  End Sub)
+               Main.Bt_gm0600.PerformClick()
+               Assert.Equal(1.5, PY()(1))
+               Assert.Equal(0.8, PY()(n))
+               CloseModal.Enqueue(Sub(f)
+                                      Dim d As frmPYat = f
+                                      TypeCell(d.GridofPYat, 0, 0, "3")
+                                      d.Bt_Cancel.PerformClick()
+                                  End Sub)
+               Main.Bt_gm0600.PerformClick()
+               Assert.Equal(1.5, PY()(1))
+               Main.Tool_Bt6.PerformClick()
+               Main.Tool_Bt7.PerformClick()
+               Assert.True(Main.Op_gm0604.Checked And Main.Op_gm0600.Checked)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SurchargeTypedIsCheckedKeptAndShownAgain()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               Type(Main.Txt_gm0600, "12.5")
+               Msgs.Clear()
+               Type(Main.Txt_gm0601, "")
+               Assert.Equal({"適切な値を入力して下さい"}, Msgs.ToArray())
+               Type(Main.Txt_gm0602, "10.26")
+               Main.Tool_Bt6.PerformClick()
+               Main.Tool_Bt7.PerformClick()
+               Assert.Equal(12.5, Blgdata.GPow.Jo_Kju(0))
+               Assert.Equal("12.500", Main.Txt_gm0600.Text)
+               Assert.Equal("0.000", Main.Txt_gm0601.Text)
+               Assert.Equal("10.3", Main.Txt_gm0602.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SectionForcesAreKeptForSupportAndSpanApart()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               Main.Tab_C006.SelectedIndex = 1
+               TypeCell(Main.GridofDMN, 0, 0, "15")
+               TypeCell(Main.GridofDMN, 1, 1, "-4")
+               Main.Cmb_gm0600.SelectedIndex = 1
+               Assert.Equal("0.000", CStr(Main.GridofDMN.Rows(0).Cells(0).Value))
+               TypeCell(Main.GridofDMN, 0, 0, "7")
+               Main.Tool_Bt6.PerformClick()
+               Main.Tool_Bt7.PerformClick()
+               Assert.Equal("7.000", CStr(Main.GridofDMN.Rows(0).Cells(0).Value))
+               Main.Cmb_gm0600.SelectedIndex = 0
+               Assert.Equal("15.000", CStr(Main.GridofDMN.Rows(0).Cells(0).Value))
+               Dim D = If(Blgdata.Kihon.S_Hoko = 0, Blgdata.DHT(Blgdata.Kihon.HoT), Blgdata.DHH(Blgdata.Kihon.HoH))
+               Assert.Equal(-4.0, D.KPHK(0).Dmn(1).S(0, 1))
+               Assert.Equal(7.0, D.KPHK(1).Dmn(1).M(0, 0))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProbeDlg()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               CloseModal.Enqueue(Sub(f)
+                                      Dim d As frmTKList = f
+                                      CloseModal.Enqueue(Sub(g)
+                                                             Console.WriteLine("DLG " & g.GetType().FullName & " " & g.Text)
+                                                             For Each fi In g.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                                 Console.WriteLine("  " & fi.Name & " : " & fi.FieldType.Name)
+                                                             Next
+                                                             g.DialogResult = DialogResult.Cancel
+                                                         End Sub)
+                                      d.BeginInvoke(New MethodInvoker(Sub()
+                                                                          d.Bt_Save0.PerformClick()
+                                                                          d.Bt_Cancel0.PerformClick()
+                                                                      End Sub))
+                                  End Sub)
+               Main.Bt_gm0610.PerformClick()
+           End Sub)
+    End Sub
+
+End Class
