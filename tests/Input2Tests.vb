@@ -20,9 +20,13 @@ Public Class Input2Tests
 
     ''' <summary>
     ''' A new project (新規, answering No to a save prompt) laid out on 基本条件 as typed: 20 m by
-    ''' 10 m, 3 rows of 4 piles.
+    ''' 10 m, 3 rows of 4 piles. Every screen opens on its first page, as a test before may have left
+    ''' another page shown.
     ''' </summary>
     Friend Shared Sub NewDeck()
+        For Each t In Main.Tab_gm
+            t.SelectedIndex = 0
+        Next t
         Answers.Enqueue(DialogResult.No)
         Main.MenuItem_New.PerformClick()
         Answers.Clear()
@@ -34,6 +38,8 @@ Public Class Input2Tests
 
     ''' <summary>Types into a grid cell as the user does: edit, type, leave the edit.</summary>
     Friend Shared Sub TypeCell(ByVal g As DataGridView, ByVal r As Integer, ByVal c As Integer, ByVal s As String)
+        ' A click from outside the grid enters the cell even when it is the current one.
+        g.CurrentCell = Nothing
         g.CurrentCell = g.Rows(r).Cells(c)
         g.BeginEdit(True)
         g.EditingControl.Text = s
@@ -49,12 +55,19 @@ Public Class Input2Tests
                TypeCell(Main.GridofDoso, 0, 5, "10")
                TypeCell(Main.GridofDoso, 1, 0, "-8")
                TypeCell(Main.GridofDoso, 1, 5, "20")
-               Main.Cmb_gm0501.SelectedIndex = 1
+               Type(Main.Txt_gm0015, "60")
+               ' > of the pile (法線直角方向), then > of the row (法線平行方向).
+               Main.Bt_gm0506.PerformClick()
                Assert.Equal("", CStr(Main.GridofDoso.Rows(0).Cells(0).Value))
+               Main.Bt_gm0502.PerformClick()
+               Assert.Equal(2, KuHNum(0))
                Main.Tool_Bt7.PerformClick()
                Main.Tool_Bt6.PerformClick()
-               Main.Cmb_gm0501.SelectedIndex = 0
+               Main.Bt_gm0500.PerformClick()
+               Main.Bt_gm0504.PerformClick()
                Assert.Equal("-8.000", CStr(Main.GridofDoso.Rows(1).Cells(0).Value))
+               Assert.Equal("60.0", Main.Txt_gm0015.Text)
+               Assert.Equal(60.0, Blgdata.Kihon.Bunbo)
                With KuiData2(1).KRow(1).Doso
                    Assert.Equal(2, .Np)
                    Assert.Equal(-2.5, .Hyoko(1))
@@ -63,6 +76,7 @@ Public Class Input2Tests
                End With
            End Sub)
     End Sub
+
     <Fact>
     Public Sub SoilCopiesGoToThePilesOfTheRowOrToEveryRowAfterYes()
         UI(Sub()
@@ -121,9 +135,10 @@ Public Class Input2Tests
 
     ''' <summary>
     ''' Fills frmTKList as the user does: name and sizes, the main-girder positions (front) and
-    ''' loads (side), the cross-beam loads of 全幅方向 and, after &gt;, of 全長方向; then OK.
+    ''' loads (side), the cross-beam loads of 全幅方向 and, after &gt;, of 全長方向; then OK unless
+    ''' told not to.
     ''' </summary>
-    Friend Shared Sub FillLoad(ByVal d As frmTKList, ByVal Name As String)
+    Friend Shared Sub FillLoad(ByVal d As frmTKList, ByVal Name As String, Optional ByVal Ok As Boolean = True)
         d.Tab_C001.SelectedIndex = 0
         Type(d.Txt_gm003, Name)
         Type(d.Txt_gm004, "2.5")
@@ -142,7 +157,7 @@ Public Class Input2Tests
         d.Bt_gm1.PerformClick()
         TypeCell(d.GridofTKLst, 0, 0, "9")
         TypeCell(d.GridofTKLst, 0, 1, "60")
-        d.Bt_OK1.PerformClick()
+        If Ok Then d.Bt_OK1.PerformClick()
     End Sub
 
     <Fact>
@@ -156,6 +171,12 @@ Public Class Input2Tests
                Main.Tool_Bt7.PerformClick()
                Assert.Equal("T25", CStr(Main.GridofTKList.Rows(0).Cells(0).Value))
                Assert.True(Main.List_gm0600.GetItemChecked(0))
+               ' 使用する移動荷重: a load left unchecked is not used.
+               Main.List_gm0600.SetItemChecked(0, False)
+               Main.Tool_Bt6.PerformClick()
+               Assert.Equal(0, Blgdata.TK(1).sww)
+               Main.Tool_Bt7.PerformClick()
+               Assert.False(Main.List_gm0600.GetItemChecked(0))
                Assert.Equal(1, Blgdata.TKNum)
                With Blgdata.TK(1)
                    Assert.Equal(10.0, .TK_leng(1))
@@ -219,6 +240,35 @@ Public Class Input2Tests
     End Sub
 
     <Fact>
+    Public Sub MovingLoadIsMirroredPerDirection()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt7.PerformClick()
+               CloseModal.Enqueue(Sub(f)
+                                      Dim d As frmTKList = f
+                                      FillLoad(d, "T25", False)
+                                      ' Back to 全幅方向 (2.5 m), which is mirrored; 全長方向 is not.
+                                      d.Bt_gm0.PerformClick()
+                                      d.Bt_Rvs.PerformClick()
+                                      d.Tab_C001.SelectedIndex = 0
+                                      d.Bt_RvsPC.PerformClick()
+                                      d.Bt_OK0.PerformClick()
+                                  End Sub)
+               Main.Bt_gm0610.PerformClick()
+               With Blgdata.TK(1)
+                   Assert.Equal(0.4, .TKh(0).DDx(1), 6)
+                   Assert.Equal(70.0, .TKh(0).Dpp(1))
+                   Assert.Equal(2.2, .TKh(0).DDx(2), 6)
+                   Assert.Equal(9.0, .TKh(1).DDx(1))
+                   ' The side view is mirrored about the 全長, 10 m.
+                   Assert.Equal(5.0, .TKp(1).DDx(1))
+                   Assert.Equal(120.0, .TKp(1).Dpp(1))
+                   Assert.Equal(9.0, .TKp(1).DDx(2))
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UpliftCoefficientsAreSetInFrmPYatOnOkOnly()
         UI(Sub()
                NewDeck()
@@ -228,15 +278,17 @@ Public Class Input2Tests
                Main.Op_gm0604.Checked = True
                Assert.True(Main.Bt_gm0600.Enabled)
                Dim PY = Function() If(Blgdata.Kihon.S_Hoko = 0, Blgdata.GPow.PYht, Blgdata.GPow.PYhh)
-               Dim n As Integer = UBound(PY())
+               Dim n As Integer
+               ' One row a span, k of span 1 in the first.
                CloseModal.Enqueue(Sub(f)
                                       Dim d As frmPYat = f
-                                      Assert.Equal(n, d.GridofPYat.RowCount)
+                                      n = d.GridofPYat.RowCount
                                       TypeCell(d.GridofPYat, 0, 0, "1.5")
                                       TypeCell(d.GridofPYat, n - 1, 0, "0.8")
                                       d.Bt_OK.PerformClick()
                                   End Sub)
                Main.Bt_gm0600.PerformClick()
+               Assert.Equal(UBound(PY()), n)
                Assert.Equal(1.5, PY()(1))
                Assert.Equal(0.8, PY()(n))
                CloseModal.Enqueue(Sub(f)
@@ -293,26 +345,166 @@ Public Class Input2Tests
            End Sub)
     End Sub
 
+    ''' <summary>A left click on the model drawing.</summary>
+    Friend Shared Sub ClickModel(ByVal x As Integer, ByVal y As Integer)
+        Fire(Main.Pic_gm0070, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+    End Sub
+
     <Fact>
-    Public Sub ProbeDlg()
+    Public Sub ModelZoomsByTwoClicksShowsWholeAndScrolls()
         UI(Sub()
                NewDeck()
+               Main.Tool_Bt8.PerformClick()
+               Assert.True(Kln.nl > 0)
+               Dim w As Double = x_max - x_min
+               ' Two clicks do nothing until 拡大 or 縮小 is chosen.
+               ClickModel(100, 100)
+               ClickModel(300, 250)
+               Assert.Equal(w, x_max - x_min)
+               Main.Op_gm0702.Checked = True
+               ClickModel(100, 100)
+               ClickModel(300, 250)
+               Assert.True(x_max - x_min < w / 2)
+               Main.Bt_gm0710.PerformClick()
+               Assert.Equal(w, x_max - x_min, 6)
+               Assert.False(Main.Op_gm0702.Checked)
+               Main.Op_gm0703.Checked = True
+               ClickModel(100, 100)
+               ClickModel(300, 250)
+               Assert.True(x_max - x_min > w)
+               Dim x0 As Double = x_min
+               Main.Sb_H_gm.Value = 5
+               Assert.Equal(x0 + 10 / z_scl, x_min, 6)
+               Assert.Equal(0, Main.Sb_H_gm.Value)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModelListFollowsTheDirectionAlsoAfterTheLayoutChanges()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt8.PerformClick()
+               Assert.Equal(3, Main.Cmb_gm0700.Items.Count)
+               Main.Op_gm0701.Checked = True
+               Assert.Equal(4, Main.Cmb_gm0700.Items.Count)
+               Main.Bt_gm0703.PerformClick()
+               Assert.Equal(3, Main.Cmb_gm0700.SelectedIndex)
+               Main.Tool_Bt1.PerformClick()
+               Type(Main.Txt_gm0011, "5")
+               Main.Tool_Bt8.PerformClick()
+               Assert.Equal(5, Main.Cmb_gm0700.Items.Count)
+               Assert.StartsWith("法線直角方向", CStr(Main.Cmb_gm0700.Items(0)))
+               Main.Op_gm0700.Checked = True
+           End Sub)
+    End Sub
+
+    ''' <summary>Ticks or clears a check-box cell as a click does.</summary>
+    Friend Shared Sub Tick(ByVal g As DataGridView, ByVal r As Integer, ByVal c As Integer)
+        g.CurrentCell = g.Rows(r).Cells(c)
+        g.BeginEdit(True)
+        CType(g.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = Not CBool(g.CurrentCell.Value)
+        g.EndEdit()
+    End Sub
+
+    <Fact>
+    Public Sub LoadCombinationsAndOptionsAreKeptAndShownAgain()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt9.PerformClick()
+               Dim Kp = Function() If(Blgdata.Kihon.S_Hoko = 0, Blgdata.KpHT, Blgdata.KpHH)
+               Dim ke As Integer = Kp().Kke(4, 3), ks As Integer = Kp().Kss(1, 6), ky As Integer = Blgdata.KYT.Kke(2, 1)
+               Main.Tab_C008.SelectedIndex = 2
+               Tick(Main.GridofCombi0, 4, 3)
+               ' 使用限界 skips data column 3: grid column 5 is Kss(, 6).
+               Tick(Main.GridofCombi1, 1, 5)
+               Main.Tab_C008.SelectedIndex = 1
+               Tick(Main.GridofCmby0, 2, 1)
+               Main.Op_gm0803.Checked = True
+               Main.Cmb_gm0800.SelectedIndex = 3
+               ' 杭の考え方 of the second row.
+               Main.Tab_C008.SelectedIndex = 0
+               Main.GridofPil_Mode.CurrentCell = Main.GridofPil_Mode.Rows(1).Cells(0)
+               Main.GridofPil_Mode.BeginEdit(True)
+               CType(Main.GridofPil_Mode.EditingControl, ComboBox).SelectedIndex = 1
+               Main.GridofPil_Mode.EndEdit()
+               Main.Tool_Bt11.PerformClick()
+               Assert.Equal(2, If(Blgdata.Kihon.S_Hoko = 0, Blgdata.Jobuko.PJht(1), Blgdata.Jobuko.PJhh(1)))
+               Assert.Equal(1 - ke, Kp().Kke(4, 3))
+               Assert.Equal(1 - ks, Kp().Kss(1, 6))
+               Assert.Equal(1 - ky, Blgdata.KYT.Kke(2, 1))
+               Assert.Equal(1, Blgdata.Kihon.sw_EDIT_HR)
+               Assert.Equal(3, Blgdata.Kihon.sw_min_TKK)
+               Main.Tool_Bt9.PerformClick()
+               Assert.Equal(ke = 0, CBool(Main.GridofCombi0.Rows(4).Cells(3).Value))
+               Assert.Equal(ky = 0, CBool(Main.GridofCmby0.Rows(2).Cells(1).Value))
+               Assert.True(Main.Op_gm0803.Checked)
+               Assert.Equal(3, Main.Cmb_gm0800.SelectedIndex)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LimitStateCoefficientsAreCheckedKeptAndShownAgain()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt11.PerformClick()
+               Type(Main.Txt_gm0030, "1.234")
+               Type(Main.Txt_gm0064, "0.00025")
+               Type(Main.Txt_gm0066, "120")
+               Type(Main.Txt_gm0085, "0.6")
+               Msgs.Clear()
+               Type(Main.Txt_gm0031, "-1")
+               Type(Main.Txt_gm0032, "")
+               Assert.Equal({"適切な値を入力して下さい", "適切な値を入力して下さい"}, Msgs.ToArray())
+               Main.Op_gm0013.Checked = True
+               Main.Tool_Bt9.PerformClick()
+               Main.Tool_Bt11.PerformClick()
+               With Blgdata.Kihon
+                   Assert.Equal(1.23, .GanmaF(0, 0))
+                   Assert.Equal(0.0, .GanmaF(0, 1))
+                   Assert.Equal(0.00025, .EpF(0))
+                   Assert.Equal(120.0, .TKsg)
+                   Assert.Equal(0.6, .Ks_PC)
+                   Assert.Equal(1, .sw_Wlim)
+               End With
+               Assert.Equal("1.23", Main.Txt_gm0030.Text)
+               Assert.Equal("0.00", Main.Txt_gm0032.Text)
+               Assert.Equal("0.0002500", Main.Txt_gm0064.Text)
+               Assert.Equal("120.0", Main.Txt_gm0066.Text)
+               Assert.True(Main.Op_gm0013.Checked)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StatusBarGuidesTheControlEnteredOrPointedAt()
+        UI(Sub()
+               NewDeck()
+               Main.Tool_Bt6.PerformClick()
+               Dim Bar = Main.ToolStripStatusLabel1
+               ' Each copy button's guidance tells its own direction, as its confirmation does.
+               Fire(Main.Bt_gm0510, "Enter")
+               Assert.Equal("現在表示してある法線直角方向の各土層データを法線平行方向でコピーします", Bar.Text)
+               Fire(Main.Bt_gm0511, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 3, 3, 0))
+               Assert.Equal("現在表示してある土層データを法線直角方向でコピーします", Bar.Text)
+               Fire(Main.Tab_C005, "Enter")
+               Assert.Equal("", Bar.Text)
                Main.Tool_Bt7.PerformClick()
-               CloseModal.Enqueue(Sub(f)
-                                      Dim d As frmTKList = f
-                                      CloseModal.Enqueue(Sub(g)
-                                                             Console.WriteLine("DLG " & g.GetType().FullName & " " & g.Text)
-                                                             For Each fi In g.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                                 Console.WriteLine("  " & fi.Name & " : " & fi.FieldType.Name)
-                                                             Next
-                                                             g.DialogResult = DialogResult.Cancel
-                                                         End Sub)
-                                      d.BeginInvoke(New MethodInvoker(Sub()
-                                                                          d.Bt_Save0.PerformClick()
-                                                                          d.Bt_Cancel0.PerformClick()
-                                                                      End Sub))
-                                  End Sub)
-               Main.Bt_gm0610.PerformClick()
+               Main.Txt_gm0602.Text = "10.1"
+               Fire(Main.Txt_gm0602, "Enter")
+               Assert.Equal("海水の単位体積重量を入力します", Bar.Text)
+               Assert.Equal(4, Main.Txt_gm0602.SelectionLength)
+               ' Presses alternate: the first selects all, the next leaves the caret where pressed.
+               Fire(Main.Txt_gm0602, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))
+               Assert.True(MD_TXT_SEL_FLG)
+               Fire(Main.Txt_gm0602, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))
+               Assert.False(MD_TXT_SEL_FLG)
+               Fire(Main.Op_gm0604, "Enter")
+               Assert.Equal("揚圧力の計算式を指定します", Bar.Text)
+               Main.Tool_Bt11.PerformClick()
+               Fire(Main.Txt_gm0085, "Enter")
+               Assert.Equal("PC鋼材の引張応力度の制限係数を入力します", Bar.Text)
+               ' A box with no guidance of its own leaves the text as it was.
+               Fire(Main.Txt_gm0070, "Enter")
+               Assert.Equal("PC鋼材の引張応力度の制限係数を入力します", Bar.Text)
            End Sub)
     End Sub
 

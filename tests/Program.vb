@@ -18,14 +18,24 @@ Public Module Program
     ''' <summary>Runs a step on the program's UI thread, the program started.</summary>
     Public Sub UI(ByVal Stp As Action)
         Start()
+        Stuck = Nothing
         Dim Err As Exception = Nothing
-        Invoker.Invoke(New MethodInvoker(Sub()
-                                             Try
-                                                 Stp()
-                                             Catch ex As Exception
-                                                 Err = ex
-                                             End Try
-                                         End Sub))
+        Dim Done As New ManualResetEvent(False)
+        Invoker.BeginInvoke(New MethodInvoker(Sub()
+                                                  Try
+                                                      Stp()
+                                                  Catch ex As Exception
+                                                      Err = ex
+                                                  Finally
+                                                      Done.Set()
+                                                  End Try
+                                              End Sub))
+        If Not Done.WaitOne(60000) Then
+            ' A modal form nobody answers: cancel every modal form until the step comes back.
+            Stuck = ""
+            Done.WaitOne(30000)
+            Throw New TimeoutException("The step was left waiting on a modal form:" & Stuck)
+        End If
         If Err IsNot Nothing Then Throw New Exception(Err.Message, Err)
     End Sub
 
@@ -71,10 +81,16 @@ Public Module Program
     ''' <summary>Answers the program's message boxes and closes its modal forms that a test names.</summary>
     Public CloseModal As New Queue(Of Action(Of Form))
 
+    Private Stuck As String
+
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
         Dim f As Form
         For Each f In Application.OpenForms
-            If f.Modal Then
+            If f.Modal And Stuck IsNot Nothing Then
+                Stuck &= " " & f.Name & "(" & f.Text & ")"
+                f.DialogResult = DialogResult.Cancel
+                Exit For
+            ElseIf f.Modal Then
                 If f.GetType().Name = "MessageBoxForm" Then
                     Msgs.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                     f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)

@@ -317,7 +317,7 @@ Partial Public Class frmMain
             CmbNum7 = 0
 
             ' This list shows every pile on its own, without grouping.
-            If Op_gm71(1).Checked Then
+            If Op_gm70(1).Checked Then
                 For i = 1 To Kui_P(1)
                     Cmb_gm0700.Items.Add("法線直角方向　杭" & ValToStr(i, "#0", 8) & "  " & "列目")
                 Next i

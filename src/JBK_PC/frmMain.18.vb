@@ -133,9 +133,12 @@ Partial Public Class frmMain
             wit = wit + Grid.Columns(col).Width
         Next col
 
-        ' Rows.Count here is whatever the previous fill left, not a fixed 12. With more positions
-        ' than current rows, the grid grows to maxCnt rows. Otherwise RowCount is set back to 12.
-        If maxCnt > Grid.Rows.Count Then
+        ' With more positions than the 12 rows, the grid grows to maxCnt rows. Otherwise
+        ' RowCount is set back to 12. Row 0 is made current first: a current row that RowCount
+        ' removes would move the current cell to a row still holding the previous list, which
+        ' CurrentCellChanged would pick.
+        Grid.CurrentCell = Grid(0, 0)
+        If maxCnt > 12 Then
             Grid.RowCount = maxCnt
             ' The height below always shows 12 rows, so extra rows bring a vertical scroll bar.
             ' The extra 18 pixels of width go with that case. With the widths from Set_Grid_TKPos
@@ -263,8 +266,9 @@ Partial Public Class frmMain
     Private Sub GridofTKPos_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridofTKPos.CurrentCellChanged
 
         ' Kept identical to GridofTKPos_CellClick. Keyboard moves and programmatic CurrentCell
-        ' changes arrive here rather than at CellClick.
-        If GridofTKPos.CurrentCell.Value <> "" Then
+        ' changes arrive here rather than at CellClick. The grid also drops its current cell
+        ' (Nothing here, e.g. when Mono creates the grid's window again), which picks no row.
+        If GridofTKPos.CurrentCell IsNot Nothing AndAlso GridofTKPos.CurrentCell.Value <> "" Then
             TKGyo = GridofTKPos.CurrentCell.RowIndex
             If Dlg_TKP_Flg = 0 Then frmTKPosList.Show()
 

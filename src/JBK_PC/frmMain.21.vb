@@ -478,7 +478,10 @@ Partial Public Class frmMain
         Call Set_Cmb_gm9_TKj()
 
         EK_FLG = True
+        ' As in Cmb_gm0900_SelectedValueChanged: the paint draws into the picture's image, so a
+        ' second paint is queued to show what the first one drew.
         Pic_gm(11).Refresh()
+        Pic_gm(11).Invalidate()
 
     End Sub
 
@@ -556,8 +559,6 @@ Partial Public Class frmMain
                             For i = 0 To L.np - 1
                                 If (f = 0 And L.Y(i) > ye) Or (f = 1 And L.Y(i) < ye) Then xe = L.X(i) : ye = L.Y(i)
                             Next i
-                            ' A line with no ordinate of this sign gets no placement.
-                            If ye = 0 Then Continue For
                             eTK(k).RedimTkp(h, f, m, 2 * n, sw)
                             For r = 0 To 1
                                 For w = 1 To n

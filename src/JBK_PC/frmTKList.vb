@@ -512,8 +512,10 @@ Public Class frmTKList
     End Sub
 
     ''' <summary>
-    ''' Both tabs share this handler. Files not ending in ".TKH" go to the TKD reader. The record
-    ''' left in CTK replaces the entry, and the controls are refilled from it.
+    ''' Both tabs share this handler. Files not ending in ".TKH" go to the TKD reader. The controls
+    ''' are stored into the entry first, as 書込 does, so a .TKD file, which holds one direction,
+    ''' keeps the rest of what is shown. The record left in CTK replaces the entry, and the controls
+    ''' are refilled from it.
     ''' </summary>
     Private Sub Bt_Read_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_Read1.Click, Bt_Read0.Click
         '   荷重データを読み込む
@@ -525,6 +527,7 @@ Public Class frmTKList
         End With
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             FNAME = OpenFileDialog1.FileName
+            Call Get_Data_TK()
             ' Mid from Len - 3 returns the last four characters, e.g. "A.TKH" gives ".TKH".
             If Mid(FNAME, Len(FNAME) - 3) = ".TKH" Then
                 Call Open_TK_Data(FNAME)

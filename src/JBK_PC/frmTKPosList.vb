@@ -98,7 +98,7 @@ Public Class frmTKPosList
 
             '作用位置、E、P、E*P
             Sum = Sum + Dpp
-            Grid.Rows(i).HeaderCell.Value = i + 1
+            Grid.Rows(i).HeaderCell.Value = CStr(i + 1)
             Grid.Rows(i).Cells(0).Value = Format(Dxx, "##0.000")
             Grid.Rows(i).Cells(1).Value = Format(Ddx, "##0.000000")
             Grid.Rows(i).Cells(2).Value = Format(thDpp, "##0.000")

@@ -208,9 +208,9 @@ Partial Public Class frmMain
 
         If sw = 0 Then
             Select Case Index
-                Case 0 'コメント"現在表示してある土層データを法線直角方向でコピーします"
+                Case 1 'コメント"現在表示してある土層データを法線直角方向でコピーします"
                     ToolStripStatusLabel1.Text = "現在表示してある土層データを法線直角方向でコピーします"
-                Case 1 'コメント"現在表示してある法線直角方向の各土層データを法線平行方向でコピーします"
+                Case 0 'コメント"現在表示してある法線直角方向の各土層データを法線平行方向でコピーします"
                     ToolStripStatusLabel1.Text = "現在表示してある法線直角方向の各土層データを法線平行方向でコピーします"
                 Case 2 'コメント"各杭の(仮想)地表面を自動的に計算します"
                     ToolStripStatusLabel1.Text = "各杭の(仮想)地表面を自動的に計算します"
