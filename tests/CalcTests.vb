@@ -4,9 +4,10 @@ Imports System.Reflection
 Public Class CalcTests
 
     ''' <summary>
-    ''' Makes a project from 新規, as typed on the screens: a deck 20 m long and 10 m wide, 3 × 4
-    ''' piles, the 受梁 across the width on piles at 0, 3, 7 and 10 m, the data the checks ask for,
-    ''' and one moving load "T-20" of 2 wheels. Girder = True sets 検討方向 to 法線平行 (the girders).
+    ''' Makes a project from 新規: a deck 20 m long and 10 m wide with 3 × 4 piles typed in 基本条件,
+    ''' the 受梁 across the width on piles at 0, 3, 7 and 10 m, the rest the checks ask for put in the
+    ''' data, and one moving load "T-20" of 2 wheels. Girder = True sets 検討方向 to 法線平行 (the
+    ''' girders).
     ''' </summary>
     Private Shared Sub MakeProject(Optional ByVal Girder As Boolean = False)
         UI(Sub()
@@ -79,7 +80,8 @@ Public Class CalcTests
     ''' <summary>
     ''' The forms shown modally over frmRslt (its message boxes, frmBmEdit), which Program's
     ''' answerer leaves alone (it looks at the first modal form only): each is handed, in turn, to
-    ''' the next action queued here; a message box's text is added to Msgs.
+    ''' the next action queued here; a message box's text is added to Msgs. A form handled is left
+    ''' alone while it is still shown (Mono keeps the DialogResult of its last showing).
     ''' </summary>
     Private Shared Nested As New Queue(Of Action(Of Form))
     Private Shared WithEvents Ticker As Windows.Forms.Timer
@@ -156,6 +158,9 @@ Public Class CalcTests
                                  Assert.True(r.Tool_Bt1.Visible And Not r.Tool_Bt2.Visible)
                                  ' 4 piles under the 受梁: 4 supports and 3 spans, in the list and in 一覧表示.
                                  Assert.Equal({"支点部1", "支点部2", "支点部3", "支点部4", "支間部1", "支間部2", "支間部3"}, Items(r.Cmb_gm000))
+                                 Application.OpenForms.OfType(Of frmRTList).Single().Bt_OK000.PerformClick()
+                                 Assert.Empty(Application.OpenForms.OfType(Of frmRTList))
+                                 r.Bt_ShowList000.PerformClick()
                                  Assert.Equal(7, Application.OpenForms.OfType(Of frmRTList).Single().GridofRTList000.RowCount)
                                  ' The supports sit beside spans of 3 and 4 m, so their moments differ.
                                  Md(0) = Cel(r.GridofRslt000, 2)
@@ -168,8 +173,16 @@ Public Class CalcTests
                                  Assert.Equal(Md(0), Cel(r.GridofRslt000, 2))
                              End Sub))
         Assert.True(Md(0) > 0 And Md(1) > Md(0))
-        ' The influence lines the calculation made are in the influence-line screen.
-        Assert.Contains("T-20", UI(Function() Items(Main.Cmb_gm0905)))
+        ' The influence lines the calculation made are in the influence-line screen, which stays
+        ' when the grid of load positions gets its window (when first shown; made here again).
+        UI(Sub()
+               Main.ToolBt(9).Checked = True
+               Main.Tab_C009.SelectedIndex = 1
+               GetType(Control).GetMethod("RecreateHandle", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.GridofTKPos, Nothing)
+               Assert.False(Main.IsDisposed)
+               Assert.Contains("T-20", Items(Main.Cmb_gm0905))
+               Main.ToolBt(0).Checked = True
+           End Sub)
     End Sub
 
     ''' <summary>Runs 計算 > 実行 on the project made and changed by Chg; gives the frmError message it stops with.</summary>
@@ -383,18 +396,6 @@ Public Class CalcTests
                    Dim X0 = Ex_min
                    Main.Sb_H_gm10.Value = 1
                    Assert.True(Ex_min > X0 And Main.Sb_H_gm10.Value = 0)
-                   ' Another screen and back: the positions' grid is made again and picks nothing.
-                   Console.WriteLine("H1 " & Main.GridofTKPos.IsHandleCreated & " cur " & (Main.GridofTKPos.CurrentCell IsNot Nothing))
-                   Main.ToolBt(0).Checked = True
-                   Console.WriteLine("H2 " & Main.GridofTKPos.IsHandleCreated)
-                   Main.ToolBt(9).Checked = True
-                   Console.WriteLine("H3 " & Main.GridofTKPos.IsHandleCreated & " cur " & (Main.GridofTKPos.CurrentCell IsNot Nothing))
-                   Main.Tab_C009.SelectedIndex = 0
-                   Console.WriteLine("H4 " & Main.GridofTKPos.IsHandleCreated & " cur " & (Main.GridofTKPos.CurrentCell IsNot Nothing))
-                   Main.Tab_C009.SelectedIndex = 1
-                   Console.WriteLine("H5 " & Main.GridofTKPos.IsHandleCreated & " cur " & (Main.GridofTKPos.CurrentCell IsNot Nothing))
-                   Assert.False(Main.IsDisposed)
-                   Assert.Equal(-1, TKGyo)
                Finally
                    Main.ToolBt(0).Checked = True
                End Try

@@ -134,10 +134,10 @@ Partial Public Class frmMain
         Next col
 
         ' With more positions than the 12 rows, the grid grows to maxCnt rows. Otherwise
-        ' RowCount is set back to 12. Row 0 is made current first: a current row that RowCount
-        ' removes would move the current cell to a row still holding the previous list, which
-        ' CurrentCellChanged would pick.
-        Grid.CurrentCell = Grid(0, 0)
+        ' RowCount is set back to 12. The previous list is blanked first: a current row that
+        ' RowCount removes moves the current cell to another row, which CurrentCellChanged would
+        ' pick by what it held.
+        For row = 0 To Grid.RowCount - 1 : Grid.Rows(row).Cells(0).Value = "" : Next row
         If maxCnt > 12 Then
             Grid.RowCount = maxCnt
             ' The height below always shows 12 rows, so extra rows bring a vertical scroll bar.
