@@ -24,7 +24,7 @@ Module FILE_IO_TK
     ''' reach the other, and TK1 need not have been sized before.
     ''' </summary>
     Public Sub Copy_to_TK(ByRef TK1 As TKData, ByRef TK2 As TKData)
-        Dim k, j As Integer
+        Dim k As Integer
 
         TK1.sww = TK2.sww
         TK1.Sers = TK2.Sers
@@ -40,20 +40,21 @@ Module FILE_IO_TK
             TK1.Sk_Ds_Et(k) = TK2.Sk_Ds_Et(k)
             TK1.Sk_Ds_Ek(k) = TK2.Sk_Ds_Ek(k)
 
-            TK1.TKh(k).Ns = TK2.TKh(k).Ns
-            TK1.TKh(k).Init(UBound(TK2.TKh(k).DDx))
-            For j = 0 To UBound(TK2.TKh(k).DDx)
-                TK1.TKh(k).DDx(j) = TK2.TKh(k).DDx(j)
-                TK1.TKh(k).Dpp(j) = TK2.TKh(k).Dpp(j)
-            Next j
-
-            TK1.TKp(k).Ns = TK2.TKp(k).Ns
-            TK1.TKp(k).Init(UBound(TK2.TKp(k).DDx))
-            For j = 0 To UBound(TK2.TKp(k).DDx)
-                TK1.TKp(k).DDx(j) = TK2.TKp(k).DDx(j)
-                TK1.TKp(k).Dpp(j) = TK2.TKp(k).Dpp(j)
-            Next j
+            Call Copy_TK_Group(TK1.TKh(k), TK2.TKh(k))
+            Call Copy_TK_Group(TK1.TKp(k), TK2.TKp(k))
         Next k
+    End Sub
+
+    ''' <summary>Copies one group of loads, G2, into G1, with arrays of G1's own.</summary>
+    Private Sub Copy_TK_Group(ByRef G1 As TK_HariData, ByRef G2 As TK_HariData)
+        Dim j As Integer
+
+        G1.Ns = G2.Ns
+        G1.Init(UBound(G2.DDx))
+        For j = 0 To UBound(G2.DDx)
+            G1.DDx(j) = G2.DDx(j)
+            G1.Dpp(j) = G2.Dpp(j)
+        Next j
     End Sub
 
     '------------------------------------------------------------------------------------
@@ -70,7 +71,7 @@ Module FILE_IO_TK
     ''' sww, the entry's check in the main form's load list, stays as the entry has it.
     ''' </summary>
     Public Function Open_TK_Data(ByVal FileName As String) As Integer
-        Dim k, j As Integer
+        Dim k As Integer
         Dim Open_Flag As Integer
         Dim OpenRec As String
         Dim TKK As TKData
@@ -106,23 +107,11 @@ Module FILE_IO_TK
                 TKK.Sk_Ds_Ek(1) = Val(Mid(OpenRec, 100, 11))
                 '受梁(全幅方向、全長方向)
                 For k = 0 To 1
-                    OpenRec = Read_TK_Line(Reads)
-                    TKK.TKh(k).Ns = Val(Mid(OpenRec, 1, 11))
-                    For j = 1 To TKK.TKh(k).Ns
-                        OpenRec = Read_TK_Line(Reads)
-                        TKK.TKh(k).DDx(j) = Val(Mid(OpenRec, 1, 11))
-                        TKK.TKh(k).Dpp(j) = Val(Mid(OpenRec, 12, 11))
-                    Next j
+                    Call Read_TK_Group(Reads, TKK.TKh(k))
                 Next k
                 '主桁(正面方向、側面方向)
                 For k = 0 To 1
-                    OpenRec = Read_TK_Line(Reads)
-                    TKK.TKp(k).Ns = Val(Mid(OpenRec, 1, 11))
-                    For j = 1 To TKK.TKp(k).Ns
-                        OpenRec = Read_TK_Line(Reads)
-                        TKK.TKp(k).DDx(j) = Val(Mid(OpenRec, 1, 11))
-                        TKK.TKp(k).Dpp(j) = Val(Mid(OpenRec, 12, 11))
-                    Next j
+                    Call Read_TK_Group(Reads, TKK.TKp(k))
                 Next k
                 Reads.Close()
             End Using
@@ -148,7 +137,7 @@ Module FILE_IO_TK
     ''' (全幅方向 0, 全長方向 1). Errors are handled as in Open_TK_Data, leaving CTK an unchanged copy.
     ''' </summary>
     Public Function Open_TK_Data_TKD(ByVal FileName As String) As Integer
-        Dim ii, j As Integer
+        Dim ii As Integer
         Dim Open_Flag As Integer
         Dim OpenRec As String
         Dim TKK As TKData
@@ -172,15 +161,8 @@ Module FILE_IO_TK
                 '全幅または全長
                 OpenRec = Read_TK_Line(Reads)
                 TKK.TK_leng(ii) = Val(Mid(OpenRec, 1, 11))
-                '作用荷重数
-                OpenRec = Read_TK_Line(Reads)
                 TKK.TKh(ii).Init(20)
-                TKK.TKh(ii).Ns = Val(Mid(OpenRec, 1, 11))
-                For j = 1 To TKK.TKh(ii).Ns
-                    OpenRec = Read_TK_Line(Reads)
-                    TKK.TKh(ii).DDx(j) = Val(Mid(OpenRec, 1, 11))
-                    TKK.TKh(ii).Dpp(j) = Val(Mid(OpenRec, 12, 11))
-                Next j
+                Call Read_TK_Group(Reads, TKK.TKh(ii))
                 Reads.Close()
             End Using
             CTK = TKK
@@ -244,6 +226,24 @@ Module FILE_IO_TK
             Save_TK_Data = 1
         End Try
     End Function
+
+    ''' <summary>
+    ''' Reads one group of loads: the line of the number of loads, then one position/load line per
+    ''' load. More loads than Grp has room for is a wrong layout.
+    ''' </summary>
+    Private Sub Read_TK_Group(ByVal Reads As System.IO.StreamReader, ByRef Grp As TK_HariData)
+        Dim j As Integer
+        Dim OpenRec As String
+
+        '作用荷重数
+        OpenRec = Read_TK_Line(Reads)
+        Grp.Ns = Val(Mid(OpenRec, 1, 11))
+        For j = 1 To Grp.Ns
+            OpenRec = Read_TK_Line(Reads)
+            Grp.DDx(j) = Val(Mid(OpenRec, 1, 11))
+            Grp.Dpp(j) = Val(Mid(OpenRec, 12, 11))
+        Next j
+    End Sub
 
     ''' <summary>
     ''' ReadLine that treats the end of the file as a wrong layout, so a file that stops before the
