@@ -11,14 +11,9 @@ Public Class CalcTests
     ''' </summary>
     Private Shared Sub MakeProject(Optional ByVal Girder As Boolean = False)
         UI(Sub()
-               Dim Box = {Main.Txt_gm0001, Main.Txt_gm0002, Main.Txt_gm0003, Main.Txt_gm0004, Main.Txt_gm0010, Main.Txt_gm0011}
-               Dim Txt = {"20", "10", "3", "1.5", "3", "4"}
-               If FState.Dirty = True Then Answers.Enqueue(DialogResult.No)
-               Main.MenuItem_New.PerformClick()
-               For i = 0 To 5
-                   Box(i).Text = Txt(i)
-                   GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box(i), {EventArgs.Empty})
-               Next
+               NewProject("20", "10", "3", "4")
+               Typ(Main.Txt_gm0003, "3")
+               Typ(Main.Txt_gm0004, "1.5")
                Y_Pos(1) = 0 : Y_Pos(2) = 3 : Y_Pos(3) = 7 : Y_Pos(4) = 10
                If Girder Then Main.Op_gm0(0).Checked = True
                With Blgdata.Jobuko.PC

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The file jobs of the main window, through its menu: 新規, 開く, the recent files, 桟橋データのインポート,
 ''' 上書き保存, 名前を付けて保存 and 終了. File dialogs are answered with Pick, the save and recent-file
@@ -11,20 +9,9 @@ Public Class FileTests
     Private Const Prompt As String = "データは更新されています。保存しますか？"
 
     ''' <summary>Types Text into Box and leaves it, as the user does.</summary>
-    Private Shared Sub Type(ByVal Box As Control, ByVal Text As String)
-        Box.Text = Text
-        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>新規 (changes of the project shown are not saved), then a 30 x 20 m deck on 3 x 4 piles.</summary>
     Private Shared Sub MakeProject()
-        Answers.Enqueue(DialogResult.No)
-        Main.MenuItem_New.PerformClick()
-        Answers.Clear()
-        Type(Main.Txt_gm0001, "30")
-        Type(Main.Txt_gm0002, "20")
-        Type(Main.Txt_gm0010, "3")
-        Type(Main.Txt_gm0011, "4")
+        NewProject("30", "20", "3", "4")
     End Sub
 
     ''' <summary>新規追加 on the 桁 screen: the girder shown, copied as one of the project's own.</summary>
@@ -215,7 +202,7 @@ Public Class FileTests
                Licensed(Sub()
                             Pick(a)
                             Main.MenuItem_SaveAs.PerformClick()
-                            Type(Main.Txt_gm0001, "40")
+                            Typ(Main.Txt_gm0001, "40")
                             Pick(b)
                             Main.MenuItem_SaveAs.PerformClick()
                             Assert.Equal({b, a}, {Main.MenuItem_RecentFile02.Text, Main.MenuItem_RecentFile03.Text})
@@ -259,7 +246,7 @@ Public Class FileTests
                Licensed(Sub()
                             Pick(f)
                             Main.MenuItem_Save.PerformClick() ' no name yet: asked as by Save As
-                            Type(Main.Txt_gm0001, "45.5")
+                            Typ(Main.Txt_gm0001, "45.5")
                             CloseModal.Enqueue(Sub(d) d.DialogResult = DialogResult.Cancel)
                             Main.MenuItem_Save.PerformClick()
                             Assert.Equal(1, CloseModal.Count) ' no dialog this time

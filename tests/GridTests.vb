@@ -11,7 +11,7 @@ Public Class GridTests
         If k = Keys.Enter Then
             GetType(AEC_GRID).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, New Object() {k})
         Else
-            InputTests.Fire(Grid, "KeyDown", New KeyEventArgs(k))
+            Fire(Grid, "KeyDown", New KeyEventArgs(k))
         End If
     End Sub
 
@@ -55,7 +55,7 @@ Public Class GridTests
                        Dim g As AEC_GRID = CType(f, frmTKList).GridofTKLst
                        Dim r As Integer
                        CType(f, frmTKList).Tab_C001.SelectedIndex = 1         '受梁
-                       InputTests.Fire(g, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 60, 50, 0))
+                       Fire(g, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 60, 50, 0))
                        Assert.True(g.Grid_Data_Del.Available And g.Grid_Data_Ins.Available And g.Grid_Data_CIs.Available)
                        g.ContextMenuStrip.Show(g, New Point(60, 50))
                        Assert.True(g.ContextMenuStrip.Visible)
@@ -94,7 +94,7 @@ Public Class GridTests
                InputTests.NewDeck()
                InputTests.Screen(4, 1)
                Dim g As AEC_GRID = Main.GridofHoroLen
-               InputTests.Fire(g, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 80, 30, 0))
+               Fire(g, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 80, 30, 0))
                Assert.False(g.Grid_Data_Del.Available Or g.Grid_Data_Ins.Available Or g.Grid_Data_CIs.Available)
                g.ContextMenuStrip.Show(g, New Point(80, 30))
                Assert.False(g.ContextMenuStrip.Visible)

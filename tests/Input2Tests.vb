@@ -6,11 +6,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class Input2Tests
 
-    ''' <summary>Raises a control's event as the UI does (Leave, Enter, Click).</summary>
-    Friend Shared Sub Fire(ByVal c As Object, ByVal Ev As String, Optional ByVal e As EventArgs = Nothing)
-        c.GetType().GetMethod("On" & Ev, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
-    End Sub
-
     ''' <summary>Types into a text box and leaves it.</summary>
     Friend Shared Sub Type(ByVal t As TextBox, ByVal s As String)
         Fire(t, "Enter")
@@ -27,13 +22,7 @@ Public Class Input2Tests
         For Each t In Main.Tab_gm
             t.SelectedIndex = 0
         Next t
-        Answers.Enqueue(DialogResult.No)
-        Main.MenuItem_New.PerformClick()
-        Answers.Clear()
-        Type(Main.Txt_gm0001, "20")
-        Type(Main.Txt_gm0002, "10")
-        Type(Main.Txt_gm0010, "3")
-        Type(Main.Txt_gm0011, "4")
+        NewProject("20", "10", "3", "4")
     End Sub
 
     ''' <summary>Types into a grid cell as the user does: edit, type, leave the edit.</summary>

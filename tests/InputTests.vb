@@ -6,23 +6,12 @@ Imports System.Reflection
 ''' </summary>
 Public Class InputTests
 
-    ''' <summary>Types into a box and leaves it: its Leave handler runs as when focus moves on.</summary>
-    Friend Shared Sub Typ(ByVal Box As Control, ByVal Text As String)
-        Box.Text = Text
-        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, New Object() {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Types into a grid cell and moves on to the next row (or back to the one above).</summary>
     Friend Shared Sub TypCell(ByVal Grid As AEC_GRID, ByVal Row As Integer, ByVal Col As Integer, ByVal Text As String)
         Grid.CurrentCell = Grid(Col, Row)
         Grid.BeginEdit(True)
         Grid.EditingControl.Text = Text
         Grid.CurrentCell = Grid(Col, If(Row + 1 < Grid.RowCount, Row + 1, Row - 1))
-    End Sub
-
-    ''' <summary>Raises a control's event On&lt;Ev&gt; as the UI does (CellClick, CellDoubleClick...).</summary>
-    Friend Shared Sub Fire(ByVal c As Object, ByVal Ev As String, ByVal e As EventArgs)
-        c.GetType().GetMethod("On" & Ev, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
     ''' <summary>Runs Open, which shows a dialog modally; Work gets the dialog and closes it.</summary>
@@ -55,14 +44,7 @@ Public Class InputTests
 
     ''' <summary>新規 (No to 保存確認), then 基本条件 typed: a 30 m x 12 m deck on 4 x 3 piles.</summary>
     Friend Shared Sub NewDeck()
-        Answers.Clear()
-        Answers.Enqueue(DialogResult.No)
-        Main.MenuItem_New.PerformClick()
-        Answers.Clear()
-        Typ(Main.Txt_gm0001, "30")
-        Typ(Main.Txt_gm0002, "12")
-        Typ(Main.Txt_gm0010, "4")
-        Typ(Main.Txt_gm0011, "3")
+        NewProject("30", "12", "4", "3")
     End Sub
 
     ''' <summary>Clicks the side button of screen n (1 基本条件 ... 11 限界状態) and shows its tab Page.</summary>

@@ -39,6 +39,32 @@ Public Module Program
         If Err IsNot Nothing Then Throw New Exception(Err.Message, Err)
     End Sub
 
+    ''' <summary>Raises a control's event On&lt;Ev&gt; as the UI does (Leave, Enter, CellClick, KeyDown...).</summary>
+    Public Sub Fire(ByVal c As Object, ByVal Ev As String, Optional ByVal e As EventArgs = Nothing)
+        c.GetType().GetMethod("On" & Ev, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Types into a box as the user does: the text, then leaving the box.</summary>
+    Public Sub Typ(ByVal Box As Control, ByVal Text As String)
+        Box.Text = Text
+        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' 新規 (No to a save prompt), then 基本条件 typed: the deck's length and width (m), and its
+    ''' rows and columns of piles.
+    ''' </summary>
+    Public Sub NewProject(ByVal Length As String, ByVal Width As String, ByVal Rows As String, ByVal Columns As String)
+        Answers.Clear()
+        Answers.Enqueue(DialogResult.No)
+        Main.MenuItem_New.PerformClick()
+        Answers.Clear()
+        Typ(Main.Txt_gm0001, Length)
+        Typ(Main.Txt_gm0002, Width)
+        Typ(Main.Txt_gm0010, Rows)
+        Typ(Main.Txt_gm0011, Columns)
+    End Sub
+
     ''' <summary>Lets pending window messages run (e.g. a modeless form's Load).</summary>
     Public Sub Pump()
         Application.DoEvents()
