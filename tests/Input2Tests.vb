@@ -13,15 +13,8 @@ Public Class Input2Tests
         Fire(t, "Leave")
     End Sub
 
-    ''' <summary>
-    ''' A new project (新規, answering No to a save prompt) laid out on 基本条件 as typed: 20 m by
-    ''' 10 m, 3 rows of 4 piles. Every screen opens on its first page, as a test before may have left
-    ''' another page shown.
-    ''' </summary>
+    ''' <summary>A new project laid out on 基本条件 as typed: 20 m by 10 m, 3 rows of 4 piles.</summary>
     Friend Shared Sub NewDeck()
-        For Each t In Main.Tab_gm
-            t.SelectedIndex = 0
-        Next t
         NewProject("20", "10", "3", "4")
     End Sub
 

@@ -13,7 +13,8 @@ Public Module Program
     Public Answers As New Queue(Of DialogResult)
     Public Main As frmMain
     Private Invoker As Form
-    Private WithEvents Answerer As Windows.Forms.Timer
+    Private Answerer As System.Threading.Timer
+    Private Answering As Integer
 
     ''' <summary>Runs a step on the program's UI thread, the program started.</summary>
     Public Sub UI(ByVal Stp As Action)
@@ -52,9 +53,13 @@ Public Module Program
 
     ''' <summary>
     ''' 新規 (No to a save prompt), then 基本条件 typed: the deck's length and width (m), and its
-    ''' rows and columns of piles.
+    ''' rows and columns of piles. Every screen opens on its first page, as a test before may have
+    ''' left another page shown.
     ''' </summary>
     Public Sub NewProject(ByVal Length As String, ByVal Width As String, ByVal Rows As String, ByVal Columns As String)
+        For Each t In Main.Tab_gm
+            t.SelectedIndex = 0
+        Next t
         Answers.Clear()
         Answers.Enqueue(DialogResult.No)
         Main.MenuItem_New.PerformClick()
@@ -84,8 +89,7 @@ Public Module Program
             Dim Th As New Thread(Sub()
                                      Invoker = New Form
                                      Dim h = Invoker.Handle
-                                     Answerer = New Windows.Forms.Timer With {.Interval = 50}
-                                     Answerer.Start()
+                                     Answerer = New System.Threading.Timer(AddressOf Answer, Nothing, 50, 50)
                                      Ready.Set()
                                      Application.Run()
                                  End Sub)
@@ -109,22 +113,34 @@ Public Module Program
 
     Private Stuck As String
 
-    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
-        Dim f As Form
-        For Each f In Application.OpenForms
-            If f.Modal And Stuck IsNot Nothing Then
-                Stuck &= " " & f.Name & "(" & f.Text & ")"
-                f.DialogResult = DialogResult.Cancel
-                Exit For
-            ElseIf f.Modal Then
-                If f.GetType().Name = "MessageBoxForm" Then
-                    Msgs.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                    f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
-                ElseIf CloseModal.Count > 0 Then
-                    CloseModal.Dequeue()(f)
-                End If
-                Exit For
-            End If
-        Next f
+    ''' <summary>
+    ''' Posts Answer_Forms to the UI thread every 50 ms, one at a time. A posted step also runs in the
+    ''' message loop of a modal form, and also while an earlier one waits in a form it opened.
+    ''' </summary>
+    Private Sub Answer(ByVal State As Object)
+        If Interlocked.Exchange(Answering, 1) = 1 Then Exit Sub
+        Invoker.BeginInvoke(New MethodInvoker(Sub()
+                                                  Answering = 0
+                                                  Try
+                                                      Answer_Forms()
+                                                  Catch ex As Exception
+                                                      ' What a test's closing step threw: the test's own asserts tell.
+                                                  End Try
+                                              End Sub))
+    End Sub
+
+    ''' <summary>Answers the modal form on top, the one whose message loop runs.</summary>
+    Private Sub Answer_Forms()
+        Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+        If f Is Nothing Then
+        ElseIf Stuck IsNot Nothing Then
+            Stuck &= " " & f.Name & "(" & f.Text & ")"
+            f.DialogResult = DialogResult.Cancel
+        ElseIf f.GetType().Name = "MessageBoxForm" Then
+            Msgs.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+        ElseIf CloseModal.Count > 0 Then
+            CloseModal.Dequeue()(f)
+        End If
     End Sub
 End Module
