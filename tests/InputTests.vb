@@ -222,6 +222,20 @@ Public Class InputTests
     End Sub
 
     <Fact>
+    Public Sub ThePilesOfTheRowShownOutlastAVisitToTheBasicConditions()
+        UI(Sub()
+               NewDeck()
+               Screen(2)
+               Main.Cmb_gm0400.SelectedIndex = 2
+               Main.GridofKuiSun(1, 1).Value = "23.000"        'as frmKuiSun's OK leaves pile 2
+               Screen(1)
+               Screen(2)
+               Assert.Equal(23.0, KuiData2(3).KRow(2).Kui.length)
+               Assert.Equal("23.000", Main.GridofKuiSun(1, 1).Value)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CorrosionIsKeptPerPileAndCopiedToAll()
         UI(Sub()
                NewDeck()

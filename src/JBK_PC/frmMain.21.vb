@@ -1,4 +1,4 @@
-Namespace JBK_PC
+﻿Namespace JBK_PC
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -52,10 +52,13 @@ Partial Public Class frmMain
                 W_Wide = Val(Me.Txt_gm0005.Text)
                 ' After a file is read SAVEDATA is True, so Set_KuiCount_Data takes the counts and
                 ' the positions T_Kui/Y_Kui from Blgdata and rebuilds the pile grids, the pile
-                ' combos and the drawing. The X call runs first, as in Chk_PC_Data.
+                ' combos and the drawing. The X call runs first, as in Chk_PC_Data. It also empties
+                ' the 杭寸法 grid, so on any other visit the layout on the screen is kept as it is.
                 If Val(Me.Txt_gm0001.Text) > 0 And Val(Me.Txt_gm0002.Text) > 0 Then
-                    Set_KuiCount_Data(0)
-                    Set_KuiCount_Data(1)
+                    If SAVEDATA = True Then
+                        Set_KuiCount_Data(0)
+                        Set_KuiCount_Data(1)
+                    End If
                 Else
                     Pic_bm(1).Clear(Color.Black)
                     Pic_gm(1).Refresh()
