@@ -116,6 +116,35 @@ Public Class HelpTests
     End Sub
 
     <Fact>
+    Public Sub TheStartChecksForANewVersionOnlyWhenTheItemIsChecked()
+        Dim Was As Boolean = g_VerCheckFlag
+        Dim Arg As String = Here("AutoVerUp.arg")
+        File.Move(Here("AutoVerUp.exe"), Here("AutoVerUp.exe.bak"))
+        Try
+            File.WriteAllText(Here("AutoVerUp.exe"), "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > '" & Arg & "'" & vbLf)
+            Process.Start(New ProcessStartInfo("chmod", "+x """ & Here("AutoVerUp.exe") & """") With {.UseShellExecute = False}).WaitForExit()
+            For Each Flag As Boolean In {False, True}
+                File.Delete(Arg)
+                UI(Sub()
+                       g_VerCheckFlag = Flag
+                       ' 次の起動：新しい主画面の Load。その Set_Control が向け直す最近使ったファイルは戻す
+                       Dim Items As ToolStripMenuItem() = RecentFile
+                       Using f As New frmMain
+                           GetType(frmMain).GetMethod("frmMain_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f, EventArgs.Empty})
+                       End Using
+                       RecentFile = Items
+                   End Sub)
+                Assert.Equal(If(Flag, "/update", "(not started)"), If(File.Exists(Arg), File.ReadAllText(Arg), "(not started)"))
+            Next Flag
+        Finally
+            g_VerCheckFlag = Was
+            File.Delete(Arg)
+            File.Delete(Here("AutoVerUp.exe"))
+            File.Move(Here("AutoVerUp.exe.bak"), Here("AutoVerUp.exe"))
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EveryScreenHelpButtonOpensItsPage()
         Dim Bts As New List(Of Control)
         Dim Walk As Action(Of Control) = Sub(c)
@@ -125,8 +154,6 @@ Public Class HelpTests
         UI(Sub() Walk(Main))
         Assert.Equal(26, Bts.Count)
         For Each b As Control In Bts
-            ' Bt_Help1002（疲労限界：ヘルプボタンだけのタブ）は Handles になく、名前の付いたページもない
-            If b.Name = "Bt_Help1002" Then Continue For
             Dim Doc As String = Opened(True, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, New Object() {EventArgs.Empty}))
             Assert.True(Doc.StartsWith(Here("help") & "/") And Doc.EndsWith(".htm") And File.Exists(Doc), b.Name & ": " & Doc)
         Next b

@@ -569,10 +569,10 @@ Partial Module FILE_IO
         Try
             '   ì˙é˙Ç™Ç±Ç±Ç≈"TIMEDATE"Ç©ÇÁ"TIMEDATE_Y"Ç…ïœçX
             Using sw1 As StreamWriter = New StreamWriter("TIMEDATE", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
-                ' "/" in the pattern becomes the current culture's date separator. "hh" is the
-                ' 12-hour clock with no AM/PM, so 13:05:09 is written as 01:05:09.
+                ' "/" in the pattern becomes the current culture's date separator. "HH" is the
+                ' 24-hour clock, so 13:05:09 is written as it is.
                 sw1.WriteLine(Format(Now, "yy/MM/dd"))
-                sw1.WriteLine(Format(Now, "hh:mm:ss"))
+                sw1.WriteLine(Format(Now, "HH:mm:ss"))
                 sw1.Close()
             End Using
         Catch ex As Exception

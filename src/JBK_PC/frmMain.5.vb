@@ -94,6 +94,8 @@ Partial Public Class frmMain
         Set_Control()   '*** コントロールの設定
 
         MenuItem_NewVer.Checked = g_VerCheckFlag
+        '起動時の最新バージョンチェック（ヘルプ→最新ﾊﾞｰｼﾞｮﾝの確認と同じ）
+        If g_VerCheckFlag Then MenuItem_Update_Click(MenuItem_Update, EventArgs.Empty)
 
         GetRecentFile()
 

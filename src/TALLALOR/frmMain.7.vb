@@ -673,7 +673,8 @@ Partial Public Class frmMain
                                                                                                       Bt_Help0301.Click, Bt_Help0302.Click, Bt_Help0303.Click, Bt_Help0400.Click, _
                                                                                                       Bt_Help0500.Click, Bt_Help0600.Click, Bt_Help0601.Click, Bt_Help0700.Click, _
                                                                                                       Bt_Help0800.Click, Bt_Help0801.Click, Bt_Help0802.Click, Bt_Help0803.Click, _
-                                                                                                      Bt_Help0900.Click, Bt_Help0901.Click, Bt_Help1000.Click, Bt_Help1001.Click
+                                                                                                      Bt_Help0900.Click, Bt_Help0901.Click, Bt_Help1000.Click, Bt_Help1001.Click, _
+                                                                                                      Bt_Help1002.Click
 
         Dim lret As Integer
         Dim M As Integer
@@ -711,6 +712,7 @@ Partial Public Class frmMain
         Help(9, 1) = "第２タブ（計算結果）.htm"
         Help(10, 0) = "第１タブ（部分係数）.htm"
         Help(10, 1) = "第２タブ（使用限界）.htm"
+        Help(10, 2) = "第３タブ（疲労限界）.htm"
 
         ' The help path "help\..." is relative, so the working directory is set to PCJ_PATH first.
         ChDrive(PCJ_PATH)
