@@ -18,6 +18,7 @@ Public Class CalcTests
                If Girder Then Main.Op_gm0(0).Checked = True
                With Blgdata.Jobuko.PC
                    .Ukehari.a(1) = 0.5 : .Ukehari.a(2) = 0.25 : .Ukehari.a(3) = 2 : .Ukehari.a(4) = 0.75 : .Ukehari.a(5) = 1 : .Ukehari.a(6) = 0.5
+                   .HTK(0).TKei = 2 : .HTK(0).Pich = 0.25 : .HTK(0).Cple = 2      '支点部のせん断補強筋 D10
                    .HosoAtsu = 0.05 : .Tifuku(0).Haba = 0.5 : .Tifuku(1).Haba = 0.5 : .HoroCnt = 6 : .HDanse = 1 : .KDanse = 1 : .YDanse = 1
                    For i = 0 To 1
                        .YkoKeta.H0(i) = 1 : .YkoKeta.H1(i) = 0.2 : .YkoKeta.H2(i) = 0.3 : .YkoKeta.H3(i) = 0.5
@@ -153,6 +154,7 @@ Public Class CalcTests
                                  Assert.True(r.Tool_Bt1.Visible And Not r.Tool_Bt2.Visible)
                                  ' 4 piles under the 受梁: 4 supports and 3 spans, in the list and in 一覧表示.
                                  Assert.Equal({"支点部1", "支点部2", "支点部3", "支点部4", "支間部1", "支間部2", "支間部3"}, Items(r.Cmb_gm000))
+                                 Assert.Equal(10.0, FILE_IO_RT.jbp(0).HTK_Kei)
                                  Application.OpenForms.OfType(Of frmRTList).Single().Bt_OK000.PerformClick()
                                  Assert.Empty(Application.OpenForms.OfType(Of frmRTList))
                                  r.Bt_ShowList000.PerformClick()
@@ -334,6 +336,32 @@ Public Class CalcTests
         Answers.Enqueue(DialogResult.No)
         Assert.False(WithRslt(Show, Sub(r) Return))
         Assert.Contains(Msgs, Function(m) m.StartsWith("計算を行ったバージョンと現在使用しているバージョンが異なります"))
+    End Sub
+
+    <Fact>
+    Public Sub AProjectOpenedAgainShowsItsOwnResults()
+        Dim Dir = Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "DATA")
+        Dim a = Path.Combine(Dir, "RsltA.pcj"), b = Path.Combine(Dir, "RsltB.pcj")
+        Dim Md(2) As Double
+        For Each f In {a, b}
+            File.Delete(f)
+            MakeProject()
+            ' B's 受梁 is higher, so heavier.
+            If f = b Then UI(Sub() Blgdata.Jobuko.PC.Ukehari.a(5) = 1.5)
+            Licensed(Sub()
+                         FileTests.Pick(f)
+                         Main.MenuItem_SaveAs.PerformClick()
+                     End Sub)
+            WithRslt(AddressOf RunCal, Sub(r) Md(If(f = a, 0, 1)) = Cel(r.GridofRslt000, 2))
+        Next f
+        UI(Sub()
+               FileTests.Pick(a)
+               Main.MenuItem_Open.PerformClick()
+           End Sub)
+        Answers.Enqueue(DialogResult.Yes)       '計算を行ったデータと現在のデータが異なります
+        Assert.True(WithRslt(Sub() Main.MenuItem_RunDsp.PerformClick(), Sub(r) Md(2) = Cel(r.GridofRslt000, 2)))
+        Assert.True(Md(1) > Md(0))
+        Assert.Equal(Md(0), Md(2))
     End Sub
 
     <Fact>

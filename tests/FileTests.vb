@@ -22,7 +22,7 @@ Public Class FileTests
     End Sub
 
     ''' <summary>Answers the next file dialog: FileName typed in and its OK button pressed.</summary>
-    Private Shared Sub Pick(ByVal FileName As String)
+    Friend Shared Sub Pick(ByVal FileName As String)
         CloseModal.Enqueue(Sub(d)
                                d.Controls.OfType(Of ComboBox)().First(Function(c) c.TabIndex = 1).Text = FileName
                                CType(d.AcceptButton, Button).PerformClick()

@@ -12,6 +12,9 @@
 '         連結部 (1右,2左,...,n左) and 支間部, and Ykk_data.csv with one 横桁 section per span.
 '         CAL_FLG (1 line, 0) and, when n = 1 and it is missing, CEK_FLG (0, VB_Hk, VB_Po, VB_Ps).
 '         Result files that already exist are kept, so the bar diameters saved by frmRslt's OK stay.
+'         The project's results are kept beside it, in <folder><title> of CAL_FILE's lines 2 and 1
+'         with .Uke (受梁) or .Syk (主桁): written when n = 0; when n = 1 the result files
+'         missing are read back from it, if it is there, instead of made from PCJ_WIN_SI.CAL.
 Namespace JBK_PC
 Module PCFileCreate
 
@@ -59,6 +62,8 @@ Module PCFileCreate
             Return 1
         End If
         N = VB_N
+        Dim Cf() As String = IO.File.ReadAllLines("CAL_FILE", SJIS)
+        Dim Keep As String = Cf(1) & Cf(0) & If(VB_Ps = 0, ".Uke", ".Syk")
         Read_CAL("CAL_DATA")
         If N = 0 Then Src = "PCJ_WIN.CAL" Else Src = "PCJ_WIN_SI.CAL"
         If VB_Ps = 0 Then
@@ -67,6 +72,9 @@ Module PCFileCreate
             Files = New String() {"Cal_shgn.csv", "Syk_data.csv", "Ykk_data.csv"}
         End If
 
+        If N = 1 And IO.File.Exists(Keep) And Not Array.TrueForAll(Files, Function(f) IO.File.Exists(f)) Then
+            Load_Rslt(Keep)
+        End If
         If Not Array.TrueForAll(Files, Function(f) IO.File.Exists(f)) Then
             If Not IO.File.Exists(Src) Then Return 0 '計算していない
             If Read_PCJ(Src) <> 0 Then
@@ -86,12 +94,43 @@ Module PCFileCreate
             End If
         End If
 
+        If N = 0 Then Save_Rslt(Keep, Files)
         Write_Lines("CAL_FLG", New String() {"0"})
         If N = 1 And Not IO.File.Exists("CEK_FLG") Then
             Write_Lines("CEK_FLG", New String() {"0", CStr(VB_Hk), CStr(VB_Po), CStr(VB_Ps)})
         End If
         Return 0
     End Function
+
+    ''' <summary>
+    ''' プロジェクトの計算結果（Keep）：結果ファイルごとに、その名前、行数、その行。
+    ''' </summary>
+    Private Sub Save_Rslt(ByVal Keep As String, ByVal Files() As String)
+        Dim T As New List(Of String)
+        Dim s() As String
+        For Each f As String In Files
+            s = IO.File.ReadAllLines(f, SJIS)
+            T.Add(f) : T.Add(CStr(s.Length)) : T.AddRange(s)
+        Next f
+        Try
+            Write_Lines(Keep, T)
+        Catch ex As Exception
+            Console.WriteLine("PCFileCreate: " & Keep & " に書けません")
+        End Try
+    End Sub
+
+    Private Sub Load_Rslt(ByVal Keep As String)
+        Dim s() As String = IO.File.ReadAllLines(Keep, SJIS)
+        Dim i As Integer = 0
+        Dim n As Integer
+        Do While i + 1 < s.Length
+            n = CInt(s(i + 1))
+            Dim T(n - 1) As String
+            Array.Copy(s, i + 2, T, 0, n)
+            Write_Lines(s(i), T)
+            i = i + 2 + n
+        Loop
+    End Sub
 
     '数値を "," でつないだ1行
     Private Function Ln(ByVal ParamArray v() As Double) As String
@@ -178,7 +217,8 @@ Module PCFileCreate
         Else
             Ms(0) = w * L * L / 40 : Ms(1) = w * L * L / 14 : Vs = w * L / 4
         End If
-        m.HKei = TKK(Math.Min(Math.Max(HTK_TKei(k), 0), 12))
+        '径の番号は「なし」が 0、D6 が 1
+        If HTK_TKei(k) > 0 Then m.HKei = TKK(Math.Min(HTK_TKei(k) - 1, 12))
         m.HAw = Math.PI * m.HKei ^ 2 / 4 * 2 * Math.Max(HTK_Cple(k), 1)
         For j = 0 To 1
             m.Sd(j) = Check_Side(j, Ms(j), Vs, m.HAw, Nz(MM(HTK_Pich(k)), 250))
@@ -240,7 +280,7 @@ Module PCFileCreate
         r.RatioV = Gi * r.Vd / r.Vyd
         r.Vwd = Math.Min(1.25 * Math.Sqrt(fcd), 7.8) * bw * r.d / 1000 / 1.3
         r.RatioW = Gi * r.Vd / r.Vwd
-        r.Sgwd = Math.Max(0, r.Vs - 0.7 * r.Vcd) * 1000 * Pich / (Aw * r.d / 1.15)
+        If Aw > 0 Then r.Sgwd = Math.Max(0, r.Vs - 0.7 * r.Vcd) * 1000 * Pich / (Aw * r.d / 1.15)
         Return r
     End Function
 
