@@ -61,10 +61,12 @@ Public Class FileTests
 
     ''' <summary>
     ''' Entries Fill leaves alone: the pile layout (typed in MakeProject), the 受梁長 the 受梁 screen
-    ''' works out itself, and the lists that only choose which pile, section or part a grid shows.
+    ''' works out itself, the 断面力名称 boxes of 計算条件 that show the names typed on 他外力２, and
+    ''' the lists that only choose which pile, section or part a grid shows.
     ''' </summary>
     Private Shared ReadOnly Fixed As String() = {"Txt_gm0001", "Txt_gm0002", "Txt_gm0010", "Txt_gm0011", "Op_gm0001", "Op_gm0002",
-        "GridofPile0", "GridofPile1", "Txt_gm0123", "Txt_gm0124", "Cmb_gm0400", "Cmb_gm0012", "Cmb_gm0500", "Cmb_gm0501", "Cmb_gm0300", "Cmb_gm0600"}
+        "GridofPile0", "GridofPile1", "Txt_gm0123", "Txt_gm0124", "Cmb_gm0400", "Cmb_gm0012", "Cmb_gm0500", "Cmb_gm0501", "Cmb_gm0300", "Cmb_gm0600",
+        "GroupBox10"}
 
     ''' <summary>
     ''' Enters a value of its own into every entry of screen c and adds its name to Typed: boxes and

@@ -296,12 +296,15 @@ Public Class Input2Tests
                Type(Main.Txt_gm0601, "")
                Assert.Equal({"適切な値を入力して下さい"}, Msgs.ToArray())
                Type(Main.Txt_gm0602, "10.26")
+               Type(Main.Txt_gm0607, "クレーン")
                Main.Tool_Bt6.PerformClick()
                Main.Tool_Bt7.PerformClick()
                Assert.Equal(12.5, Blgdata.GPow.Jo_Kju(0))
                Assert.Equal("12.500", Main.Txt_gm0600.Text)
                Assert.Equal("0.000", Main.Txt_gm0601.Text)
                Assert.Equal("10.3", Main.Txt_gm0602.Text)
+               Main.Tool_Bt9.PerformClick()
+               Assert.Equal("クレーン", Main.Txt_gm0800.Text)
            End Sub)
     End Sub
 

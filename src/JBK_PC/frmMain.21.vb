@@ -366,6 +366,9 @@ Partial Public Class frmMain
 
                 Set_Grid_CmbYK_Data(GridofCmbYK(0), 0)
                 Set_Grid_CmbYK_Data(GridofCmbYK(1), 1)
+                For i = 0 To 3
+                    Txt_gm80(i).Text = Blgdata.GPow.KT_Name(i) '断面力名称
+                Next i
 
                 If Blgdata.Kihon.Keta = 0 Then
                     Op_gm0(3).Checked = True '出力有効桁
