@@ -246,8 +246,8 @@ Module Cal_HR
 
         '*** 曲׍iҤ
         ' 材料基本強度(吹付コンクリート)   
-        If FILE_IO_RT.jbp(n).m_iMeg(m) < 4 Then
-            ' m_iMeg below 4 uses column 0 and 4 or above column 1.
+        If FILE_IO_RT.jbp(n).m_iMeg(m) <= 4 Then
+            ' m_iMeg up to 4 uses column 0 and above 4 column 1.
             KeiSp = FILE_IO_RT.khn.m_dGb(0, 0)
         Else
             KeiSp = FILE_IO_RT.khn.m_dGb(0, 1)
