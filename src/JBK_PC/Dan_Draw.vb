@@ -1225,6 +1225,7 @@ Module Dan_Draw
 
         Pen1.Dispose()
         Pen2.Dispose()
+        FontJ.Dispose()
 
     End Sub
 
@@ -1402,6 +1403,7 @@ Module Dan_Draw
                     Next nWN1
 
                     If Dsl(i + 1).np = 1 Then
+                        nddd = Dsl(i).np + 1
                         For nWN1 = 1 To Dsl(i).np
                             If Dsl(i).n(nWN1) = Dsl(i + 1).n(1) And _
                             Dsl(i).C0(nWN1) = Dsl(i + 1).C0(1) And _
@@ -1615,6 +1617,8 @@ Module Dan_Draw
             hx = hx + 1
 
         End While
+
+        Pen1.Dispose()
 
     End Sub
 
