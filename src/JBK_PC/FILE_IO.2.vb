@@ -44,6 +44,7 @@ Partial Module FILE_IO
             FileClose(1)
 
         Catch ex As Exception
+            FileClose(1)
             ' The codes stay 0 here, so none of the checks below fire and the function returns 1
             ' silently.
             Data_Check_Kui = 1
@@ -291,6 +292,7 @@ Partial Module FILE_IO
             CalMTX_FLG = Val(LineBuf)
             FileClose(1)
         Catch ex As Exception
+            FileClose(1)
             CalMTX_FLG = 1
         End Try
 
@@ -440,6 +442,8 @@ Partial Module FILE_IO
         Dim FILE_SAKI As String
         Dim File_Check As Integer
         Dim ii As Integer
+        Dim Old_FPath As String
+        Dim Old_FTitle As String
 
         File_Check = SaveCheck()
 
@@ -479,9 +483,13 @@ Partial Module FILE_IO
         KuHNum(0) = 0
         KuHNum(1) = 0
 
-        ' PCJ_FPath and PCJ_FTitle change here even when OpenFileAs then fails.
+        ' PCJ_FPath and PCJ_FTitle change here and are put back if OpenFileAs then fails.
+        Old_FPath = PCJ_FPath
+        Old_FTitle = PCJ_FTitle
         Call GetFilePath(FILE_NAME, PCJ_FPath, PCJ_FTitle)
         If OpenFileAs(FILE_NAME) <> 0 Then
+            PCJ_FPath = Old_FPath
+            PCJ_FTitle = Old_FTitle
             File_Open = 1
         Else
             ' The shared table is read first and the project's own .hor second, so both sets are
