@@ -4,8 +4,8 @@ Namespace JBK_PC
     Partial Module FILE_IO
 
         ''' <summary>
-        ''' Returns 1 only when the file cannot be opened. Success, a rejected newer version and any
-        ''' exception after opening all return 0. An exception while reading shows no message and
+        ''' Returns 1 when the file cannot be opened, is of a newer version, or when an exception
+        ''' occurs while reading, and 0 on success. An exception while reading shows a message and
         ''' leaves whatever was assigned before it in place.
         ''' </summary>
         Public Function OpenFileAs(ByVal FileName As String) As Object
@@ -33,8 +33,8 @@ Namespace JBK_PC
                         MsgBox("開こうとしているファイルは" & Chr(13) & _
                                "現在使用しているシステムのバージョンよりも新しいバージョンで作成されたものです。" & Chr(13) & _
                                "本システムを最新版にしてから開いて下さい", MsgBoxStyle.Critical, "ファイルエラー")
-                        ' Leaves with the return value still 0, the same as a successful load.
                         ' Only Sysverf has been read at this point, so the project is unchanged.
+                        OpenFileAs = 1
                         Reads.Close()
                         Exit Function
                     End If
@@ -904,6 +904,9 @@ Namespace JBK_PC
                 ' failure gets this message, whatever its cause.
                 If Open_Flag = 0 Then
                     MsgBox("ファイルが見つかりません", MsgBoxStyle.OkOnly, "エラー")
+                    OpenFileAs = 1
+                Else
+                    MsgBox("ファイルの読み込み中にエラーが発生しました" & Chr(13) & ex.Message, MsgBoxStyle.Critical, "ファイルエラー")
                     OpenFileAs = 1
                 End If
             End Try
