@@ -1384,6 +1384,7 @@ Partial Module FILE_IO
 
         Catch ex As Exception
             i = 0
+            VB.MsgBox("ファイルの保存に失敗しました。" & Environment.NewLine & FileName & Environment.NewLine & ex.Message, VB.MsgBoxStyle.Critical)
 
         End Try
     End Sub
