@@ -25,8 +25,8 @@ Partial Module FILE_IO
                 Dim m As Integer
                 Dim c As Integer
                 Dim i As Integer
-                ' From here on, any exception shows no message, because the catch only reports
-                ' when this flag is still 0.
+                ' From here on, any exception is reported by the catch as a read failure,
+                ' because this flag is no longer 0.
                 CheckFile1 = 1
                 text = PORT.ReadLine()
                 ' Val returns 0 for a blank or non-numeric first line, so such a file passes the
@@ -664,8 +664,8 @@ Partial Module FILE_IO
                 ' again at End Using.
                 PORT.Close()
                 ' Drops the last four characters of the title, so "Deck1.pr3" becomes "Deck1". A
-                ' title shorter than four characters makes Left throw, and that exception is not
-                ' reported because the flag is already 1.
+                ' title shorter than four characters makes Left throw, and that exception is
+                ' reported as a read failure because the flag is already 1.
                 frmMain.Text = "PC横桟橋上部工 - " & Left(PCJ_FTitle, Len(PCJ_FTitle) - 4)
                 PCJ_TKTL = Left(PCJ_FTitle, Len(PCJ_FTitle) - 4)
                 PCJ_TKFD = PCJ_FPath
@@ -683,6 +683,8 @@ Partial Module FILE_IO
         Catch ex As Exception
             If CheckFile1 = 0 Then
                 MsgBox("ファイルが見つかりません", MsgBoxStyle.OkOnly, "エラー")
+            Else
+                MsgBox("ファイルの読み込みに失敗しました", MsgBoxStyle.Critical, "ファイルエラー")
             End If
         End Try
 	End Sub
