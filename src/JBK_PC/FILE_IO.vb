@@ -323,10 +323,10 @@ Partial Module FILE_IO
                     Exit Function
                 End If
 
-                ' KS must be at least 2*(Q(0)+Q(1)), and GL must not equal that value to within
+                ' KS must be at least 2*(Q(0)+Q(1)), and KS must not equal that value to within
                 ' 0.001.
                 If .Horo(i).KS - 2 * (.Horo(i).Q(0) + .Horo(i).Q(1)) < 0 Or _
-                   System.Math.Abs(.Horo(i).GL - 2 * (.Horo(i).Q(0) + .Horo(i).Q(1))) < 0.001 Then
+                   System.Math.Abs(.Horo(i).KS - 2 * (.Horo(i).Q(0) + .Horo(i).Q(1))) < 0.001 Then
                     Data_Check = 1
                     ErrIndex = 0
                     ErNumber = 10
