@@ -2439,8 +2439,7 @@ Module FILE_IO_RT
 
         strFilePath = PCJ_PATH & "\" & "Uke_data.csv"
 
-        ' Write errors end the Sub without a report, and the caller cannot tell whether the file
-        ' is complete.
+        ' Write errors end the Sub with a message, and the file left on disk may be incomplete.
         Try
             ' Append is False, so the old file is truncated when it is opened. It is written in
             ' Shift-JIS, the encoding the reader opens it with.
@@ -2690,7 +2689,7 @@ Module FILE_IO_RT
             End Using
 
         Catch ex As Exception
-
+            MsgBox("ファイルの保存に失敗しました" & vbCr & strFilePath & vbCr & ex.Message, , "PC横桟橋上部工")
         End Try
 
     End Sub
@@ -2702,7 +2701,7 @@ Module FILE_IO_RT
 
         strFilePath = PCJ_PATH & "\" & "Uke_tkn_data.csB"
 
-        ' Errors are ignored in the same way as in SaveData_Rslt_Uk.
+        ' Errors are reported in the same way as in SaveData_Rslt_Uk.
         Try
             Using objWriter As New StreamWriter(strFilePath, False, System.Text.Encoding.GetEncoding("Shift-JIS"))
                 objWriter.WriteLine(CHK_VER_STR_HR)
@@ -2764,7 +2763,7 @@ Module FILE_IO_RT
 
 
         Catch ex As Exception
-
+            MsgBox("ファイルの保存に失敗しました" & vbCr & strFilePath & vbCr & ex.Message, , "PC横桟橋上部工")
         End Try
 
     End Sub
@@ -3238,7 +3237,7 @@ Module FILE_IO_RT
             End Using
 
         Catch ex As Exception
-
+            MsgBox("ファイルの保存に失敗しました" & vbCr & strFilePath & vbCr & ex.Message, , "PC横桟橋上部工")
         End Try
 
     End Sub
@@ -3308,7 +3307,7 @@ Module FILE_IO_RT
                 objWriter.Close()
             End Using
         Catch ex As Exception
-
+            MsgBox("ファイルの保存に失敗しました" & vbCr & strFilePath & vbCr & ex.Message, , "PC横桟橋上部工")
         End Try
 
     End Sub
