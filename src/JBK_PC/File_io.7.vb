@@ -25,7 +25,7 @@ Partial Module FILE_IO
         Dim kt As Integer
 
 
-        ' Any exception, including a missing or unreadable file, is swallowed without a message.
+        ' Any exception, including a missing or unreadable file, is reported with a message.
         ' Whatever fields were read before the failure stay in Blgdata. Reading past the end of
         ' the file does not throw: ReadLine returns Nothing, and the fields taken from it become
         ' 0.
@@ -44,16 +44,15 @@ Partial Module FILE_IO
                 str = fs.ReadLine()
 
                 buf = fs.ReadLine()
-                Blgdata.Kihon.S_Syurui = Val(Mid(buf, 1, 11)) '        S_Syurui
-                ' When a file is rejected, only S_Syurui has been overwritten; the project name
-                ' and all other data stay as they were. Leaving through Exit Sub still disposes
-                ' the reader.
-                If Blgdata.Kihon.S_Syurui <> 0 Then
+                ' When a file is rejected, S_Syurui, the project name and all other data stay as
+                ' they were. Leaving through Exit Sub still disposes the reader.
+                If Val(Mid(buf, 1, 11)) <> 0 Then
                     MsgBox("RC桟橋には対応しておりません", MsgBoxStyle.Critical, "データエラー")
 
                     fs.Close()
                     Exit Sub
                 End If
+                Blgdata.Kihon.S_Syurui = Val(Mid(buf, 1, 11)) '        S_Syurui
                 ' The name is taken only after the type check has passed.
                 Blgdata.G_Name = str
                 buf = fs.ReadLine()
@@ -743,7 +742,7 @@ Partial Module FILE_IO
 
                 ' The title is PCJ_FTitle with its last four characters removed, e.g. "Pier1.pir"
                 ' becomes "Pier1"; it does not come from FileName. A title shorter than four
-                ' characters makes Left throw, which the Catch swallows after all data has already
+                ' characters makes Left throw, which the Catch reports after all data has already
                 ' been loaded.
                 frmMain.Text = "PC横桟橋上部工 - " & Left(PCJ_FTitle, Len(PCJ_FTitle) - 4)
                 PCJ_TKTL = Left(PCJ_FTitle, Len(PCJ_FTitle) - 4)
@@ -765,6 +764,7 @@ Partial Module FILE_IO
 
         Catch ex As Exception
             'オープンエラー
+            MsgBox("ファイルを開けませんでした" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "データエラー")
         End Try
 
     End Sub
