@@ -6,7 +6,7 @@ Module Include
     ''' </summary>
     Public Const PROCESS_QUERY_INFORMATION = &H400
 
-    Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As Long, ByVal lpExitCode As Long) As Long
+    Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As Long, ByRef lpExitCode As Long) As Long
 
     Declare Function OpenProcess Lib "kernel32" (ByVal dwDesiredAccess As Long, ByVal bInheritHandle As Long, ByVal dwProcessId As Long) As Long
 
@@ -228,15 +228,15 @@ Module Include
 
             Xm = 0.0 : Ym = 0.0
 
-            ' Finds the highest Y. Xm changes only when a new highest Y is found, so it tracks the
-            ' X of the top points. Because Ym starts at 0, vertices with Y <= 0 cannot be chosen
-            ' here.
+            ' Finds the highest Y. Xm is reset when a new highest Y is found and then takes the
+            ' largest X at that Y, so it tracks the X of the top points. Because Ym starts at 0,
+            ' vertices with Y <= 0 cannot be chosen here.
             For i = 0 To Np - 1
                 If PCK(i).Y > Ym Then
                     Ym = PCK(i).Y
-                    If PCK(i).X > Xm Then
-                        Xm = PCK(i).X
-                    End If
+                    Xm = PCK(i).X
+                ElseIf PCK(i).Y = Ym And Ym > 0.0 And PCK(i).X > Xm Then
+                    Xm = PCK(i).X
                 End If
             Next
 
