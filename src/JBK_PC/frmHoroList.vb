@@ -675,6 +675,10 @@ Public Class frmHoroList
 
         End If
 
+        FontSiz.Dispose()
+        FontSiz2.Dispose()
+        FontSiz3.Dispose()
+
         '再描画
         Pic_gm.Invalidate()
 
