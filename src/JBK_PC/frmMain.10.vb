@@ -432,7 +432,7 @@ Partial Public Class frmMain
         Next i
         If i < Cmb_gm90(3).Items.Count Then
             Cmb_gm90(3).SelectedIndex = i
-        Else
+        ElseIf Cmb_gm90(3).Items.Count > 0 Then
             Cmb_gm90(3).SelectedIndex = 0
         End If
     End Sub
