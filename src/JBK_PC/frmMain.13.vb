@@ -195,6 +195,14 @@ Partial Public Class frmMain
             If Jufuku(0) = 0 And Jufuku(1) = 0 Then
                 If Y_Pos(Y_RealP - 1) = Y_Pos(Y_RealP - 1) + Val(Moji) Or Y_Pos(Y_RealP + 1) = Y_Pos(Y_RealP - 1) + Val(Moji) Then Jufuku(1) = 1
             End If
+            If Jufuku(1) = 1 Then
+                Moji = "同じ位置に配置することはできません"
+                MsgBox(Moji)
+                GridofPile(idx).Err_Flg = True
+                GridofPile(idx).Focus()
+                Jufuku(1) = 0
+                Exit Sub
+            End If
             GridofPile(idx).Rows(Y_RealP - 1).Cells(0).Value = Format$(Val(Moji), "#0.000")
             Y_Pos(Y_RealP) = Y_Pos(Y_RealP - 1) + Val(Moji)
             If Y_RealP < GridofPile(idx).RowCount Then GridofPile(idx).Rows(Y_RealP).Cells(0).Value = Format$(Y_Pos(Y_RealP + 1) - Y_Pos(Y_RealP), "#0.000")
