@@ -134,7 +134,7 @@ Partial Public Class frmMain
                         If J <> Das(i).Num Then Moji = Moji & ","
                     Next J
                     Wk = Len(Moji)
-                    Cmb_gm010(0).Items.Add(("法線直角方向　杭" & Space(GridofHoroLen - Wk) & Moji & "  列目"))
+                    Cmb_gm010(0).Items.Add(("法線直角方向　杭" & Space(Math.Max(0, GridofHoroLen - Wk)) & Moji & "  列目"))
 
                 Else
                     Cmb_gm010(0).Items.Add("法線直角方向　杭" & ValToStr(Das(i).PNr(1), "#0", GridofHoroLen) & "  " & "列目")
