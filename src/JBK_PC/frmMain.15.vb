@@ -317,9 +317,10 @@ Partial Public Class frmMain
         Dim rtn As Integer          '関数戻り値格納
 
         ChkPCJData()
+        ChDrive(PCJ_PATH)
+        ChDir(PCJ_PATH)
 
-        ' Work files are deleted from the current directory. Unlike Open, no ChDir to PCJ_PATH
-        ' comes before this.
+        ' Work files are deleted from PCJ_PATH, as in Open.
         If Dir("*.csv") <> "" Then 'ワーク用CSVファイルの削除
             Kill("*.csv")
         End If
@@ -576,7 +577,7 @@ Partial Public Class frmMain
             st1 = "計算を行ったバージョンと現在使用しているバージョンが異なります" + ControlChars.Cr + _
                   ControlChars.Cr + _
                   "計算結果を表示しますか？"
-            ret1 = MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2
+            ret1 = MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2
             rtns = "確認"
             ret2 = MsgBox(st1, ret1, rtns)
             If ret2 = MsgBoxResult.No Then
@@ -586,7 +587,7 @@ Partial Public Class frmMain
             st1 = "計算を行ったデータと現在のデータが異なります" + ControlChars.Cr + _
                   ControlChars.Cr + _
                   "計算結果を表示しますか？"
-            ret1 = MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2
+            ret1 = MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2
             rtns = "確認"
             ret2 = MsgBox(st1, ret1, rtns)
 
