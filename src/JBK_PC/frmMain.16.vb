@@ -297,7 +297,7 @@ Partial Public Class frmMain
             ' 0, B_stH = 500, KobaiPos = 1000 and 2000 gives 500 / 1000 = 0.5 here, then 2 after
             ' inversion. A zero span or equal heights leave dX at 0, and every later step treats
             ' that as no slope.
-            dX = Math.Abs(B_stH - F_stH) / (KobaiPos(1) - KobaiPos(0))
+            dX = (B_stH - F_stH) / (KobaiPos(1) - KobaiPos(0))
         Else
             dX = 0.0#
         End If
@@ -373,8 +373,8 @@ Partial Public Class frmMain
             ' 直線と曲線が交差する座標を求める
             If dX <> 0.0# Then
                 ' The search runs from the slope start to KobaiPos(0) + (B_stH - F_stH) * dX,
-                ' which is KobaiPos(1) when B_stH > F_stH (1000 + 500 * 2 = 2000). A result of 1
-                ' is taken as a crossing at CalTool.NodeX/NodeY.
+                ' which is KobaiPos(1) (1000 + 500 * 2 = 2000). A result of 1 is taken as a
+                ' crossing at CalTool.NodeX/NodeY.
                 hantei = CalTool.CalNode(b, c, d, kui_y0, KobaiPos(0), KobaiPos(0) + (B_stH - F_stH) * dX)
             Else
                 ' With no slope b is 0, so the base is the horizontal line Y = F_stH, searched
@@ -589,7 +589,7 @@ Partial Public Class frmMain
         Dim idx As Integer
         'menu=8
         idx = Val(Mid(CType(sender, Object).name, 7)) - 103
-        cNum = idx / 2
+        cNum = idx \ 2
         Call DrawTifuku(-1, cNum, Pic_bm(8), Pic_gm(8))
     End Sub
 
