@@ -140,11 +140,11 @@ Partial Public Class frmMain
         Next
         If Tno >= 0 Then
             For ilp As Integer = ixx To TKN.RowCount - 1
-                If Tno < TKN.RowCount And qTK(Tno) > 0 Then
+                If Tno < TKN.RowCount AndAlso qTK(Tno) > 0 Then
                     ' Shifted cells are rewritten from the Integer copy, so a typed 2.5 comes back
                     ' as a whole number. Rows before ixx keep their typed text.
                     TKN.Rows(ilp).Cells(0).Value = Format(qTK(Tno), "#0")
-                ElseIf Tno < TKN.RowCount And qTK(Tno) = 0 Then
+                ElseIf Tno < TKN.RowCount AndAlso qTK(Tno) = 0 Then
                     TKN.Rows(ilp).Cells(0).Value = ""
                 ElseIf Tno >= TKN.RowCount Then
                     TKN.Rows(ilp).Cells(0).Value = ""
