@@ -349,6 +349,8 @@ Partial Public Class frmMain
         End If
 
 
+        fnt12.Dispose()
+        fnt10.Dispose()
     End Sub
     ''受働と水平力の位置を描画（x軸Pos,y軸Pos)
     Private Sub DrawKuiPos(ByVal Index As Integer, ByVal Col As Double, ByVal Row As Double, ByVal Pic_bm As System.Drawing.Graphics)
