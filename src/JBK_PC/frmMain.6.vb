@@ -28,7 +28,7 @@ Partial Public Class frmMain
 		ycp = Pic_gm.ClientRectangle.Height / 2
 		
 		
-		If (Include.FLG_DrawHoroLngth <> 0) Then Exit Sub
+		If (Include.FLG_DrawHoroLngth <> 0) Then CType(FontBohuChu, System.Drawing.Font).Dispose() : Exit Sub
 		
 		' These are the girder proportions in pixels. The overall width is 533.33 and the body
 		' height is 32 + 16 = 48, with a raised top 8 high. The top shoulders at the ends are
@@ -362,6 +362,7 @@ Partial Public Class frmMain
 			' decimals.
 			Pic_bm.DrawString(Include.Moji, CType(FontBohuChu, System.Drawing.Font), System.Drawing.Brushes.White, xcp - 283 - (Include.Longes * 4), jx(8) - 35) 'MOJI
 			Include.Moji = VB.Format(Include.Blgdata.Jobuko.PC.Ukehari.Dn(m + 1).b / 2, "0.000")
+			Include.Longes = Len(Include.Moji)
 			Pic_bm.DrawString(Include.Moji, CType(FontBohuChu, System.Drawing.Font), System.Drawing.Brushes.White, xcp + 283 - (Include.Longes * 4), jx(8) - 35) 'MOJI
 			
 			
@@ -453,7 +454,7 @@ Partial Public Class frmMain
 					Pic_bm.DrawLine(System.Drawing.Pens.Cyan, jx(13), jx(8) + 20, jx(13) + Include.ay, jx(8) + 20 - Include.ax) 'íÀà Çãîï
 					Pic_bm.DrawLine(System.Drawing.Pens.Cyan, jx(13) + jx(12), jx(8) + 20, jx(13) + jx(12) - Include.ay, jx(8) + 20 + Include.ax) 'íÀà Çãîï
 					Pic_bm.DrawLine(System.Drawing.Pens.Cyan, jx(13) + jx(12), jx(8) + 20, jx(13) + jx(12) - Include.ay, jx(8) + 20 - Include.ax) 'íÀà Çãîï
-					Pic_bm.DrawString(Include.Moji, CType(FontBohuChu, System.Drawing.Font), System.Drawing.Brushes.Cyan, jx(13) + jx(12) / 2 - (Include.Longes * 5), jx(8) + 5) 'MOJI
+					Pic_bm.DrawString(Include.Moji, CType(FontBohuChu, System.Drawing.Font), System.Drawing.Brushes.Cyan, jx(13) + jx(12) / 2 - (Include.Longes * 4), jx(8) + 5) 'MOJI
 					
 					jx(13) = jx(13) + jx(12) + jx(10)
 				Next 
@@ -543,6 +544,7 @@ Partial Public Class frmMain
 		End If
 		' Invalidate makes Pic_gm repaint so the new drawing shows.
 		Pic_gm.Invalidate()
+		CType(FontBohuChu, System.Drawing.Font).Dispose()
 		
 	End Sub
 #End Region
