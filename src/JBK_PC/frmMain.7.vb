@@ -546,6 +546,9 @@ Partial Public Class frmMain
         ' The repaint request comes last, so the picture box refreshes once with the finished
         ' drawing.
         Pic_gm.Invalidate()
+        F18tg.Dispose()
+        F16tg.Dispose()
+        F14tg.Dispose()
     End Sub
 
 End Class
