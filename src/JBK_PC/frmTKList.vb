@@ -30,6 +30,17 @@ Public Class frmTKList
         TKLsLft = Me.Left : TKLsTop = Me.Top
     End Sub
 
+    Private Sub frmTKList_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        Dim xx As Integer
+        Dim img As Image
+        For xx = 0 To 1
+            Pic_bm(xx).Dispose()
+            img = Pic_gm(xx).Image : Pic_gm(xx).Image = Nothing : img.Dispose()
+        Next
+        Pic_bmh.Dispose()
+        img = Pic_gmh.Image : Pic_gmh.Image = Nothing : img.Dispose()
+    End Sub
+
     Private Sub frmTKList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim xx As Integer
         ' Must be empty before the direction combo is filled. Cmb_gm001_SelectedIndexChanged skips
@@ -529,7 +540,7 @@ Public Class frmTKList
             FNAME = OpenFileDialog1.FileName
             Call Get_Data_TK()
             ' Mid from Len - 3 returns the last four characters, e.g. "A.TKH" gives ".TKH".
-            If Mid(FNAME, Len(FNAME) - 3) = ".TKH" Then
+            If UCase(Mid(FNAME, Len(FNAME) - 3)) = ".TKH" Then
                 Call Open_TK_Data(FNAME)
             Else
                 Call Open_TK_Data_TKD(FNAME)
@@ -668,7 +679,7 @@ Public Class frmTKList
         Dim lr As Double, rmax As Double, ll As Double, lmax As Double
         lr = Val(Txt_gm001.Text) : ll = Val(Txt_gm002.Text)
         ' If both dimensions are zero, the picture is left cleared to black.
-        If lr = 0 And ll = 0 Then Exit Sub
+        If lr = 0 And ll = 0 Then My_Font.Dispose() : md_Font.Dispose() : sm_Font.Dispose() : Exit Sub
         If lr > ll Then lmax = lr Else lmax = ll
         ii = Cmb_gm001.SelectedIndex
 
@@ -758,6 +769,7 @@ Public Class frmTKList
         End If
 
         Pic_gmh00.Invalidate()
+        My_Font.Dispose() : md_Font.Dispose() : sm_Font.Dispose()
     End Sub
 
     ''' <summary>
@@ -845,7 +857,7 @@ Public Class frmTKList
             ll = Val(Txt_gm005.Text)
         End If
 
-        If ll = 0 Then Exit Sub
+        If ll = 0 Then My_Font.Dispose() : md_Font.Dispose() : sm_Font.Dispose() : Exit Sub
 
         '   支点ラインを描く
         xx1 = 0 : tky1 = 0
@@ -969,6 +981,7 @@ Public Class frmTKList
             End Select
         End If
         Pic_gm(Index).Invalidate()
+        My_Font.Dispose() : md_Font.Dispose() : sm_Font.Dispose()
     End Sub
 
     Private Sub Cmb_gm001_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_gm001.Enter
