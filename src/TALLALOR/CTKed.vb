@@ -362,14 +362,13 @@ Public Class CTKed
 
         If (sw = 0) Then
 
-            ' Preserve keeps Nt, Qp and Rp of existing entries. However, the loop below re-runs
-            ' Initialize on every entry 0..n, so their Dxx/DDx/Dpp are replaced with zeroed
-            ' arrays.
+            ' Preserve keeps Nt, Qp and Rp of existing entries. The loop below runs Initialize
+            ' only on entries that have no arrays yet, so existing Dxx/DDx/Dpp are kept.
             Tkm(j, k).Tp(m).Np = n
             ReDim Preserve Tkm(j, k).Tp(m).tkp(n)
             ' 処理区間データ 構造体の初期化
             For ii = 0 To n
-                Tkm(j, k).Tp(m).tkp(ii).Initialize()
+                If Tkm(j, k).Tp(m).tkp(ii).Dxx Is Nothing Then Tkm(j, k).Tp(m).tkp(ii).Initialize()
             Next
 
         Else
@@ -379,7 +378,7 @@ Public Class CTKed
 
             ' 処理区間データ 構造体の初期化
             For ii = 0 To n
-                Tks(j, k).Tp(m).tkp(ii).Initialize()
+                If Tks(j, k).Tp(m).tkp(ii).Dxx Is Nothing Then Tks(j, k).Tp(m).tkp(ii).Initialize()
             Next
 
         End If
