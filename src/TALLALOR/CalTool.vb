@@ -43,8 +43,16 @@ Module CalTool
         If (f * g > 0) Then
             CalNode = -1
         Else
-            ' This halves the range at most 500 times. It stops early when |f+h| or |g+h| is below
-            ' 1e-7. If the midpoint gap is exactly zero, neither bound moves, so Xm stays on the
+            If (f = 0) Then
+                Xm = X1
+                GoTo eee
+            End If
+            If (g = 0) Then
+                Xm = X2
+                GoTo eee
+            End If
+            ' This halves the range at most 500 times. It stops early when the midpoint gap |h| is
+            ' below 1e-7. If the midpoint gap is exactly zero, neither bound moves, so Xm stays on the
             ' crossing.
             For i = 1 To 500
                 Xm = (X1 + X2) / 2
@@ -53,10 +61,10 @@ Module CalTool
                 h = K1 * Xm + s1 - (k2 * Xm + s2)
 
                 If (f * h < 0) Then
-                    If (Math.Abs(f + h) < 0.0000001) Then GoTo eee
+                    If (Math.Abs(h) < 0.0000001) Then GoTo eee
                     X2 = Xm
                 ElseIf (g * h < 0) Then
-                    If (Math.Abs(g + h) < 0.0000001) Then GoTo eee
+                    If (Math.Abs(h) < 0.0000001) Then GoTo eee
                     X1 = Xm
                 End If
             Next
