@@ -92,24 +92,24 @@ Module Dan_Draw_EK
             for j = 0 To Jln(MS).lp(k).nl - 1
                 If Jzh(MS).zp(k).X(Jln(MS).lp(k).ps(j)) < Ex_min Then Ex_min = Jzh(MS).zp(k).X(Jln(MS).lp(k).ps(j))
                 If Jzh(MS).zp(k).X(Jln(MS).lp(k).ps(j)) > Ex_max Then Ex_max = Jzh(MS).zp(k).X(Jln(MS).lp(k).ps(j))
-                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j)) < Ey_min Then Ey_min = Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j))
-                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j)) > Ey_max Then Ey_max = Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j))
+                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j)) < Ey_min Then Ey_min = -Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j))
+                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j)) > Ey_max Then Ey_max = -Jzh(MS).zp(k).Y(Jln(MS).lp(k).ps(j))
                 If Jzh(MS).zp(k).X(Jln(MS).lp(k).pe(j)) < Ex_min Then Ex_min = Jzh(MS).zp(k).X(Jln(MS).lp(k).pe(j))
                 If Jzh(MS).zp(k).X(Jln(MS).lp(k).pe(j)) > Ex_max Then Ex_max = Jzh(MS).zp(k).X(Jln(MS).lp(k).pe(j))
-                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j)) < Ey_min Then Ey_min = Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j))
-                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j)) > Ey_max Then Ey_max = Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j))
+                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j)) < Ey_min Then Ey_min = -Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j))
+                If -Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j)) > Ey_max Then Ey_max = -Jzh(MS).zp(k).Y(Jln(MS).lp(k).pe(j))
             Next
         Next
         for k = 0 To Jln(MS).Nli - 1
             for j = 0 To Jln(MS).li(k).nl - 1
                 If Jzh(MS).zi(k).X(Jln(MS).li(k).ps(j)) < Ex_min Then Ex_min = Jzh(MS).zi(k).X(Jln(MS).li(k).ps(j))
                 If Jzh(MS).zi(k).X(Jln(MS).li(k).ps(j)) > Ex_max Then Ex_max = Jzh(MS).zi(k).X(Jln(MS).li(k).ps(j))
-                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j)) < Ey_min Then Ey_min = Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j))
-                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j)) > Ey_max Then Ey_max = Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j))
+                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j)) < Ey_min Then Ey_min = -Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j))
+                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j)) > Ey_max Then Ey_max = -Jzh(MS).zi(k).Y(Jln(MS).li(k).ps(j))
                 If Jzh(MS).zi(k).X(Jln(MS).li(k).pe(j)) < Ex_min Then Ex_min = Jzh(MS).zi(k).X(Jln(MS).li(k).pe(j))
                 If Jzh(MS).zi(k).X(Jln(MS).li(k).pe(j)) > Ex_max Then Ex_max = Jzh(MS).zi(k).X(Jln(MS).li(k).pe(j))
-                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j)) < Ey_min Then Ey_min = Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j))
-                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j)) > Ey_max Then Ey_max = Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j))
+                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j)) < Ey_min Then Ey_min = -Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j))
+                If -Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j)) > Ey_max Then Ey_max = -Jzh(MS).zi(k).Y(Jln(MS).li(k).pe(j))
             Next
         Next
 
@@ -380,7 +380,7 @@ Module Dan_Draw_EK
 
         Dim cns As Single = 0.93333334!
         '選択された端末トラフィックの表現
-        If TKGyo < 0 Then Exit Sub
+        If TKGyo < 0 Then Fn14.Dispose() : Exit Sub
 
         ' This redraws the same geometry as ETK_Disp for row TKGyo in GreenYellow, so it has to
         ' run after ETK_Disp to show on top.
@@ -425,6 +425,7 @@ Module Dan_Draw_EK
             End If
         Next pr
 
+        Fn14.Dispose()
     End Sub
 
 
@@ -564,6 +565,7 @@ Module Dan_Draw_EK
 
         Strx = frmMain.Cmb_gm0901.Text + "－" + frmMain.Cmb_gm0904.Text
         Pic_bm.DrawString(Strx, Fn14, Brushes.White, 7, 7)
+        Fn14.Dispose()
     End Sub
 
     'デバック0036
