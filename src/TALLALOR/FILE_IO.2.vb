@@ -17,7 +17,7 @@ Partial Module FILE_IO
         Dim I, J, k As Integer
         Dim iPile_Temp As String
         Dim reader As System.IO.StreamReader
-        ' Any exception, including a missing file or a bad array bound, is caught with no message.
+        ' Any exception, including a missing file or a bad array bound, is caught and shown in a message.
         ' Fields already read keep their new values, and the title and dirty flags are left
         ' unchanged.
         Try
@@ -615,6 +615,7 @@ Partial Module FILE_IO
                 If reader IsNot Nothing Then reader.Dispose()
             End Try
         Catch e As System.Exception
+            MsgBox("ファイルの読み込みに失敗しました" & vbCrLf & e.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "データエラー")
         End Try
 
     End Sub
