@@ -11,6 +11,7 @@ Partial Module FILE_IO
         ' [機能]	上流側(0),下流側(1)を読み込む
         Dim s1 As String
         Dim n_Cal As Object
+        Dim f_Open As Boolean
         n_Cal = 0
         '' CAL_FLGから流し方向情報を読み込む
         ChDrive(PCJ_PATH)
@@ -18,10 +19,12 @@ Partial Module FILE_IO
         Try
             ' File number 1 is fixed. If it is already open, FileOpen raises and the result is 1.
             FileOpen(1, "CAL_FLG", OpenMode.Input)
+            f_Open = True
             ' Val gives 0 for a non-numeric line. On failure PCRT_FLG keeps its previous value.
             s1 = LineInput(1) : FILE_IO_RT.PCRT_FLG = Val(s1)
             FileClose(1)
         Catch ex As Exception
+            If f_Open Then FileClose(1)
             n_Cal = 1
         End Try
         Read_CAL_FLG = n_Cal
@@ -50,6 +53,7 @@ Partial Module FILE_IO
         ' -------------------------------------------------------------------------
         Dim i_err As Object
         Dim s1 As String
+        Dim f_Open As Boolean
         i_err = 0
         ChDrive(PCJ_PATH)
         ChDir(PCJ_PATH)
@@ -57,6 +61,7 @@ Partial Module FILE_IO
             ' The five lines are read in a fixed order. A short file raises at the missing line
             ' and returns 1, with the earlier fields already assigned.
             FileOpen(1, "CAL_DATA", OpenMode.Input)
+            f_Open = True
             s1 = LineInput(1) : FILE_IO_RT.PCJ_VBTL = s1
             s1 = LineInput(1) : FILE_IO_RT.PCJ_VBFD = s1
             s1 = LineInput(1) : FILE_IO_RT.VB_Hk = Val(s1)
@@ -64,6 +69,7 @@ Partial Module FILE_IO
             s1 = LineInput(1) : FILE_IO_RT.VB_Ps = Val(s1)
             FileClose(1)
         Catch ex As Exception
+            If f_Open Then FileClose(1)
             i_err = 1
         End Try
         Read_CAL_DATA = i_err
@@ -124,24 +130,30 @@ Partial Module FILE_IO
         Dim wi As Integer
 
         Dim ri As Integer
+        Dim rOpen, wOpen As Boolean
 
         Dim i_err As Object
         rPath = rFldrName & rFileName & "." & KCS
         wPath = wFldrName & wFileNmae & "." & KCS
         ri = 10
         wi = 20
-        ' This routine has no Try, so open and read errors reach the caller. File numbers 10 and
-        ' 20 must not already be in use.
-        FileOpen(ri, rPath, OpenMode.Input)
-        FileOpen(wi, wPath, OpenMode.Output)
-        '  読込み
-        While Not EOF(ri)
-            sf = LineInput(ri)
-            PrintLine(wi, sf)
-        End While
+        ' Open and read errors still reach the caller, after any file opened here is closed.
+        ' File numbers 10 and 20 must not already be in use.
+        Try
+            FileOpen(ri, rPath, OpenMode.Input)
+            rOpen = True
+            FileOpen(wi, wPath, OpenMode.Output)
+            wOpen = True
+            '  読込み
+            While Not EOF(ri)
+                sf = LineInput(ri)
+                PrintLine(wi, sf)
+            End While
+        Finally
+            If rOpen Then FileClose(ri)
+            If wOpen Then FileClose(wi)
+        End Try
         ' The result is 0 whenever this line is reached.
-        FileClose(ri)
-        FileClose(wi)
         i_err = 0
         Read_And_Save_RsltFile = i_err
     End Function
@@ -166,6 +178,7 @@ Partial Module FILE_IO
                 instr.Close()
             End Using
         Catch ex As Exception
+            cCnt = 1
             Read_PC_SW = cCnt
         End Try
     End Function
@@ -189,12 +202,15 @@ Module FILE_IO_CK
         Dim i_err As Object
         Dim S1mei, S2mei As String
         Dim cnt0, cnt1 As Integer
+        Dim f0_Open, f1_Open As Boolean
         i_err = 0
         Try
             cnt0 = 10
             cnt1 = 20
             FileOpen(cnt0, Read_strFileName1, OpenMode.Input)
+            f0_Open = True
             FileOpen(cnt1, Read_strFileName2, OpenMode.Input)
+            f1_Open = True
 
             ' 2006/05/22 	↓
             S1mei = LineInput(cnt0)
@@ -228,6 +244,8 @@ Func_Exit:
             FileClose(cnt0)
             FileClose(cnt1)
         Catch ex As Exception
+            If f0_Open Then FileClose(cnt0)
+            If f1_Open Then FileClose(cnt1)
             i_err = 4
         End Try
         OpenFileAs_CHK = i_err
@@ -460,12 +478,14 @@ Module FILE_IO_EK
         ' ----------------------------------------
         Dim n_Cek As Integer
         Dim s1 As String
+        Dim f_Open As Boolean
         n_Cek = 0
         '' CEK_FLGから電極設定情報を読み込む
         ChDrive(PCJ_PATH)
         ChDir(PCJ_PATH)
         Try
             FileOpen(1, "CEK_FLG", OpenMode.Input)
+            f_Open = True
             ' The first line is returned as the result, so a nonzero value there looks the same to
             ' callers as a read failure.
             s1 = LineInput(1) : PCEK_FLG = Val(s1)
@@ -477,6 +497,7 @@ Module FILE_IO_EK
         Catch ex As Exception
             ' On failure PCEK_FLG is forced to 1; ek_Hk, ek_Po and ek_Ps keep whatever was read
             ' before the error.
+            If f_Open Then FileClose(1)
             PCEK_FLG = 1
             Read_CEK_Flg = 1
         End Try
