@@ -19,7 +19,7 @@ Partial Public Class frmMain
 
         j = 0   '杭基礎梁かどうかの判定
         ' Nothing is drawn unless both directions hold at least one pile.
-        If Kui_P(0) <= 0 Or Kui_P(1) <= 0 Then Exit Sub
+        If Kui_P(0) <= 0 Or Kui_P(1) <= 0 Then Pt_Font.Dispose() : Exit Sub
         Pic_bm.DrawLine(Pens.White, P1, Q2 + 47, P2, Q2 + 47)
         Pic_bm.DrawLine(Pens.White, P1, Q2 + 7, P1, Q2 + 53)
         Pic_bm.DrawLine(Pens.White, P2, Q2 + 7, P2, Q2 + 53)
@@ -124,6 +124,7 @@ Partial Public Class frmMain
             Pic_bm.DrawString(Moji, Pt_Font, Brushes.Magenta, MojiX, MojiY)
         End If
 
+        Pt_Font.Dispose()
         Pic_gm.Invalidate()
     End Sub
     Private Sub DrawGR_KuiPos(ByVal Pic_bm As Graphics, ByVal Pic_gm As PictureBox)
@@ -340,6 +341,8 @@ Partial Public Class frmMain
             Moji = "有効かぶり(横)"
             Pic_bm.DrawString(Moji, Pt_Font2, Brushes.Cyan, L - 47 - 12 * (Len(Moji) - 1), H - dblBSeihen + 15)
         End If
+        Pt_Font.Dispose()
+        Pt_Font2.Dispose()
         Pic_gm.Invalidate()
     End Sub
 
