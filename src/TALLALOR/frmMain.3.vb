@@ -180,6 +180,8 @@ Partial Public Class frmMain
         Pic_bm.DrawLine(Pens.Cyan, cenx - 150 + S(4) / 2, ceny + 33, cenx - 150 + S(4) / 2 + ax, ceny + 33 - ay)
         Pic_bm.DrawLine(Pens.Cyan, cenx - 150 + S(4) / 2, ceny + 33, cenx - 150 + S(4) / 2 - ax, ceny + 33 - ay)
         Pic_bm.DrawString(Moji, FNT2, Brushes.Cyan, cenx - 150 + S(4) / 2 + 3, ceny + 10 - 8)
+        FNT.Dispose()
+        FNT2.Dispose()
 		
 		' Requests a repaint of Pic_gm once all drawing into Pic_bm is done.
 		Pic_gm.Invalidate()
@@ -297,7 +299,7 @@ Partial Public Class frmMain
 		S(6) = S(6) - S(2) - S(4)
         Pic_bm.DrawLine(Pens.Cyan, S(0) - S(3) + 7, S(6), S(0) + 27, S(6))
         Pic_bm.DrawLine(Pens.Cyan, S(0) + 7, S(6) + S(4), S(0) + 27, S(6) + S(4))
-        Pic_bm.DrawLine(Pens.Cyan, S(0) + 20, S(6), S(0) + 20, S(6) + S(2))
+        Pic_bm.DrawLine(Pens.Cyan, S(0) + 20, S(6), S(0) + 20, S(6) + S(4))
         '指示線
         Pic_bm.DrawLine(Pens.Cyan, S(0) + 20, S(6), S(0) + 20 + ax, S(6) + ay)
         Pic_bm.DrawLine(Pens.Cyan, S(0) + 20, S(6), S(0) + 20 - ax, S(6) + ay)
@@ -305,6 +307,8 @@ Partial Public Class frmMain
         Pic_bm.DrawLine(Pens.Cyan, S(0) + 20, S(6) + S(4), S(0) + 20 - ax, S(6) + S(4) - ay)
         '文字
         Pic_bm.DrawString(Moji, FNT2, Brushes.Cyan, S(0) + 22, S(6) + S(4) / 2 - 8)
+        FNT.Dispose()
+        FNT2.Dispose()
 		
 		
 		Pic_gm.Invalidate()
