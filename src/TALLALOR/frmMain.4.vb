@@ -111,6 +111,8 @@ Partial Public Class frmMain
             Pic_bm.DrawString(Moji, fnt, Brushes.Cyan, x(10) + 70 - Longes / 2 * 14 * 20 / 15, x(11) - 22 - 14 * 20 / 15)
         End If
 
+        fnt.Dispose()
+        fnt12.Dispose()
         ' Requests a repaint of the picture box so the new drawing appears.
         Pic_gm.Invalidate()
     End Sub
@@ -552,6 +554,10 @@ Partial Public Class frmMain
 
         End If
 
+        fnt.Dispose()
+        fnt10.Dispose()
+        sHatch1.Dispose()
+        sHatch11.Dispose()
         Pic_gm.Invalidate()
     End Sub
     '
