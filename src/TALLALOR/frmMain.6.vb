@@ -249,6 +249,8 @@ Partial Public Class frmMain
             pro.Close()
             pro.Dispose()
         ElseIf pro.ExitCode = 259 Then
+            pro.Close()
+            pro.Dispose()
         ElseIf pro.ExitCode = 3 Then
 
             ' On exit code 3, the End below stops the program at once and form closing events do
@@ -296,7 +298,7 @@ Partial Public Class frmMain
         Else
             Call Move_Disp_EK(3, Pic_gm(11))
         End If
-        If Mse_sw > 0 Then Call KzToGz_EK(Mse_kx, Mse_ky, Mse_xa, Mse_ya) : Pic_bm(11).DrawRectangle(Pens.White, Mse_xa, Mse_ya, Mse_xb, Mse_yb)
+        If Mse_sw > 0 Then Call KzToGz_EK(Mse_kx, Mse_ky, Mse_xa, Mse_ya) : Pic_bm(11).DrawRectangle(Pens.White, Min(Mse_xa, Mse_xb), Min(Mse_ya, Mse_yb), Abs(Mse_xb - Mse_xa), Abs(Mse_yb - Mse_ya))
         Sb_H_gm10.Value = 0
     End Sub
 
@@ -313,7 +315,7 @@ Partial Public Class frmMain
         Else
             Call Move_Disp_EK(1, Pic_gm(11))
         End If
-        If Mse_sw > 0 Then Call KzToGz_EK(Mse_kx, Mse_ky, Mse_xa, Mse_ya) : Pic_bm(11).DrawRectangle(Pens.White, Mse_xa, Mse_ya, Mse_xb, Mse_yb)
+        If Mse_sw > 0 Then Call KzToGz_EK(Mse_kx, Mse_ky, Mse_xa, Mse_ya) : Pic_bm(11).DrawRectangle(Pens.White, Min(Mse_xa, Mse_xb), Min(Mse_ya, Mse_yb), Abs(Mse_xb - Mse_xa), Abs(Mse_yb - Mse_ya))
         Sb_V_gm10.Value = 0
     End Sub
 
