@@ -65,12 +65,16 @@ Partial Public Class frmRslt
         ' Only Aquamarine cells open the list.
         If GridofGenk(i).CurrentCell.Style.BackColor = Color.Aquamarine Then
             kk = Val(GridofGenk(i).CurrentCell.Value)
-            ' Values compare numerically through Val. If none matches, DX ends at Items.Count, so
-            ' the cell value is expected to be one of the items.
+            ' Values compare numerically through Val. If none matches, DX ends at Items.Count and
+            ' the list shows the cell value as it is.
             For DX = 0 To Cmb_Glst(i).Items.Count - 1
                 If kk = Val(Cmb_Glst(i).Items(DX)) Then Exit For
             Next DX
-            Cmb_Glst(i).Text = Cmb_Glst(i).Items(DX)
+            If DX < Cmb_Glst(i).Items.Count Then
+                Cmb_Glst(i).Text = Cmb_Glst(i).Items(DX)
+            Else
+                Cmb_Glst(i).Text = Convert.ToString(GridofGenk(i).CurrentCell.Value)
+            End If
             ' Kept in fields because the Leave handler writes back after focus has moved to the
             ' list.
             TGyo = GridofGenk(i).CurrentCell.RowIndex
