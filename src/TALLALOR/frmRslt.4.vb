@@ -568,10 +568,9 @@ Partial Public Class frmRslt
                         GridofGenk(Index).Rows(9).Cells(i).Style.ForeColor = Color.Black
                         GridofGenk(Index).Rows(10).Cells(i).Style.ForeColor = Color.Black
                     Else
-                        ' This test always compares m_dSgwds with m_dTKsg, whatever HTK_Kei is.
-                        ' When HTK_Kei = 0, the text colour here and the verdict in row 14 come
-                        ' from different tests.
-                        If FILE_IO_RT.jbp(n).Hr(m).Rn.m_dSgwds(i) < FILE_IO_RT.khn.m_dTKsg Then
+                        ' This test follows the same HTK_Kei branch as the verdict in row 14, so
+                        ' the text colour here and that verdict come from the same test.
+                        If (FILE_IO_RT.jbp(n).HTK_Kei = 0 AndAlso FILE_IO_RT.jbp(n).Hr(m).Rn.m_dSdsg(i) < FILE_IO_RT.jbp(n).m_dVcdsg(i) * 0.7) OrElse (FILE_IO_RT.jbp(n).HTK_Kei <> 0 AndAlso FILE_IO_RT.jbp(n).Hr(m).Rn.m_dSgwds(i) < FILE_IO_RT.khn.m_dTKsg) Then
                             GridofGenk(Index).Rows(7).Cells(i).Style.ForeColor = Color.MediumBlue
                             GridofGenk(Index).Rows(9).Cells(i).Style.ForeColor = Color.MediumBlue
                             GridofGenk(Index).Rows(10).Cells(i).Style.ForeColor = Color.MediumBlue
@@ -590,7 +589,7 @@ Partial Public Class frmRslt
 
                     Else
                         ' With Cal_HT_FLG set, the colour here follows the same HTK_Kei branch as
-                        ' the verdict, unlike the Cal_RT_FLG block above.
+                        ' the verdict, like the Cal_RT_FLG block above.
                         If FILE_IO_RT.jbp(n).HTK_Kei = 0 Then
                             If FILE_IO_RT.jbp(n).Hr(m).Rn.m_dSdsg(i) < FILE_IO_RT.jbp(n).m_dVcdsg(i) * 0.7 Then
                                 GridofGenk(Index).Rows(5).Cells(i).Style.ForeColor = Color.MediumBlue
