@@ -168,6 +168,14 @@ Public Class AEC_GRID
         MyBase.OnMouseDown(e)
     End Sub
 
+    '右クリックしたセルをカレントにしてから、行メニューとフォームの CellMouseDown に渡す
+    Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
+        If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+            Me.CurrentCell = Me.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        End If
+        MyBase.OnCellMouseDown(e)
+    End Sub
+
     Private Sub LineMenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles LineMenu.Opening
         e.Cancel = Not (Grid_Data_Del.Available Or Grid_Data_Ins.Available Or Grid_Data_CIs.Available) Or Me.CurrentCell Is Nothing
     End Sub
