@@ -483,8 +483,8 @@ Partial Public Class frmRslt
                     Next i
                 End If
 
-                ' Rows 1, 9 and 10 follow Cal_RT_FLG for this end and are tinted by the m_dSgwds
-                ' test whatever HTK_Kei is.
+                ' Rows 1, 9 and 10 follow Cal_RT_FLG for this end and use the same HTK_Kei branch
+                ' as row 14, so their tint matches the O.K./N.G. cell.
                 For i = R To L
                     If jbp(n).Cal_RT_FLG(i) = 0 Then
 
@@ -492,7 +492,7 @@ Partial Public Class frmRslt
                         GridofGenk(Index).Rows(9).Cells(i).Style.ForeColor = System.Drawing.Color.Black
                         GridofGenk(Index).Rows(10).Cells(i).Style.ForeColor = System.Drawing.Color.Black
                     Else
-                        If jbp(n).m_dSgwds(i) < khn.m_dTKsg Then
+                        If (jbp(n).HTK_Kei = 0 AndAlso jbp(n).m_dSdsg(i) < jbp(n).m_dVcdsg(i) * 0.7) OrElse (jbp(n).HTK_Kei <> 0 AndAlso jbp(n).m_dSgwds(i) < khn.m_dTKsg) Then
                             GridofGenk(Index).Rows(1).Cells(i).Style.ForeColor = System.Drawing.Color.MediumBlue
                             GridofGenk(Index).Rows(9).Cells(i).Style.ForeColor = System.Drawing.Color.MediumBlue
                             GridofGenk(Index).Rows(10).Cells(i).Style.ForeColor = System.Drawing.Color.MediumBlue
