@@ -191,6 +191,9 @@ Public Class FileTests
                Main.MenuItem_Open.PerformClick()
                Assert.Contains(Msgs.Skip(n), Function(m) m.StartsWith("開こうとしているファイルは" & vbCr & "現在使用しているシステムのバージョンよりも新しい"))
                Assert.Equal({"PC横桟橋上部工 - 無題", "30.000"}, {Main.Text, Main.Txt_gm0001.Text})
+               ' Refused, the file neither becomes the project's name nor enters the recent files.
+               Assert.Equal("UNTITLED.CDT", PCJ_FTitle)
+               Assert.NotEqual(f, Main.MenuItem_RecentFile02.Text)
            End Sub)
     End Sub
 
@@ -214,6 +217,7 @@ Public Class FileTests
                             File.Delete(b)
                             Main.MenuItem_RecentFile03.PerformClick()
                             Assert.Equal("ファイルが見つかりません", Msgs.Last())
+                            Assert.Equal("RecentA.pcj", PCJ_FTitle)
                         End Sub)
            End Sub)
     End Sub

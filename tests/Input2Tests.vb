@@ -110,9 +110,23 @@ Public Class Input2Tests
                Main.Bt_gm0512.PerformClick()
                Assert.Equal("-5.000", CStr(Main.GridofDoso.Rows(0).Cells(0).Value))
                Assert.Equal(-5.0, KuiData2(2).KRow(1).Doso.Hyoko(1))
+               ' The base falls from -5 to -9 over the slope, so a pile on it stands lower than -5.
+               Assert.Equal(-5.5, KuiData2(2).KRow(2).Doso.Hyoko(1))
                Assert.Equal(-7.0, KuiData2(2).KRow(4).Doso.Hyoko(1))
                Assert.Equal(1, KuiData2(2).KRow(4).Doso.Np)
            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' CalNode, which finds where an inclined pile meets the sloped base: y = 2x crosses y = 0 at 0
+    ''' inside -1 to 3, and y = x crosses it at 0, the start of 0 to 2.
+    ''' </summary>
+    <Fact>
+    Public Sub LinesAreFoundToCrossWhereTheyDoAlsoAtAnEndOfTheRange()
+        Assert.Equal(1, CalTool.CalNode(2, 0, 0, 0, -1, 3))
+        Assert.Equal(0.0, CalTool.NodeX, 6)
+        Assert.Equal(1, CalTool.CalNode(1, 0, 0, 0, 0, 2))
+        Assert.Equal(0.0, CalTool.NodeX, 6)
     End Sub
 
     ''' <summary>

@@ -333,6 +333,25 @@ Public Class InputTests
         File.Delete(Hor)
     End Sub
 
+    ''' <summary>
+    ''' The girder's top width PC(1) is twice the largest X of its highest strands, also when lower,
+    ''' wider strands are listed first.
+    ''' </summary>
+    <Fact>
+    Public Sub TopWidthComesFromTheHighestStrands()
+        Dim h As New HoroData
+        h.Init()
+        h.Np = 4
+        h.Set_PCK(3)
+        h.PC(0) = 1000 : h.PC(7) = 600
+        h.PCK(0).X = 100 : h.PCK(0).Y = 50
+        h.PCK(1).X = 200 : h.PCK(1).Y = 50
+        h.PCK(2).X = 50 : h.PCK(2).Y = 150
+        h.PCK(3).X = 120 : h.PCK(3).Y = 150
+        h.Set_Horo_PCK_Sunpo_Data()
+        Assert.Equal(240.0, h.PC(1))
+    End Sub
+
     <Fact>
     Public Sub HollowGirderDimensionsAreCheckedOnOK()
         UI(Sub()
