@@ -52,8 +52,8 @@ Module CalTool
                 GoTo eee
             End If
             ' This halves the range at most 500 times. It stops early when the midpoint gap |h| is
-            ' below 1e-7. If the midpoint gap is exactly zero, neither bound moves, so Xm stays on the
-            ' crossing.
+            ' below 1e-7. If the midpoint gap is exactly zero, neither bound moves, so Xm stays on
+            ' the crossing.
             For i = 1 To 500
                 Xm = (X1 + X2) / 2
                 f = K1 * X1 + s1 - (k2 * X1 + s2)

@@ -73,7 +73,7 @@ Partial Public Class frmRslt
             If DX < Cmb_Glst(i).Items.Count Then
                 Cmb_Glst(i).Text = Cmb_Glst(i).Items(DX)
             Else
-                Cmb_Glst(i).Text = Convert.ToString(GridofGenk(i).CurrentCell.Value)
+                Cmb_Glst(i).Text = GridofGenk(i).CurrentCell.Value
             End If
             ' Kept in fields because the Leave handler writes back after focus has moved to the
             ' list.
