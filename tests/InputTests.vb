@@ -256,8 +256,14 @@ Public Class InputTests
                Main.Bt_gm0014.PerformClick()
                Assert.Equal(2, Main.Cmb_gm0012.SelectedIndex)
                TypCell(g, 0, 2, "0.3")
+               TypCell(g, 1, 0, "上部工下端")
+               TypCell(g, 1, 2, "0.2")
                Screen(3)
                Screen(2)
+               Screen(3)
+               Screen(2)
+               Assert.Equal(2, KuiData2(0).KRow(3).Fsk.LvSW(2))
+               Assert.Equal("上部工下端", g(0, 1).Value)
                Assert.Equal(0.3, KuiData2(0).KRow(3).Fsk.DVal(1))
                Assert.Equal(0.1, KuiData2(0).KRow(1).Fsk.DVal(1))
                Assert.Equal(New String() {"直接入力", "-2.000", "0.300", "防食なし"}, New String() {g(0, 0).Value, g(1, 0).Value, g(2, 0).Value, g(3, 0).Value})
@@ -350,6 +356,18 @@ Public Class InputTests
         h.PCK(3).X = 120 : h.PCK(3).Y = 150
         h.Set_Horo_PCK_Sunpo_Data()
         Assert.Equal(240.0, h.PC(1))
+    End Sub
+
+    ''' <summary>The strand areas come from PCK_z_jpn.pcz read at start; a table that cannot be read is reported.</summary>
+    <Fact>
+    Public Sub StrandAreasComeFromTheTableReadAtStart()
+        UI(Sub()
+               Assert.Equal(98.71, Gaibu_Input.Set_Horo_PCK_Aps_Data(12.7))
+               Dim n As Integer = Msgs.Count
+               Gaibu_Input.Read_PCKozai_Data(Path.Combine(PCJ_PATH, "None.pcz"))
+               Assert.Equal(n + 1, Msgs.Count)
+               Assert.Contains("None.pcz", Msgs(n))
+           End Sub)
     End Sub
 
     <Fact>

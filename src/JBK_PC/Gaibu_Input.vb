@@ -701,8 +701,8 @@ Module Gaibu_Input
 
 
     ''' <summary>
-    ''' Loads the strand table that Set_Horo_PCK_Aps_Data searches. Exceptions are swallowed, so a
-    ''' failed load leaves every lookup returning 0.
+    ''' Loads the strand table that Set_Horo_PCK_Aps_Data searches. A failed load is reported, as
+    ''' it leaves every lookup returning 0.
     ''' </summary>
     Public Sub Read_PCKozai_Data(ByVal FileName As String)
         Dim s As String
@@ -740,7 +740,7 @@ Module Gaibu_Input
             End Using
 
         Catch ex As Exception
-
+            MsgBox(FileName & "の読み込みに失敗しました", MsgBoxStyle.Critical, "ファイルエラー")
         End Try
     End Sub
 

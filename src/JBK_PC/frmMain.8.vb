@@ -356,9 +356,8 @@ Partial Public Class frmMain
         Dim hght As Integer
 
         wdth = 180
-        ' Get_UkeDan_Dn_AB resizes Dn and calls Init(1) on every entry. That is why Dn has to be
-        ' read after this call and not before it, and why the rows show what Init leaves rather
-        ' than what was entered earlier.
+        ' Get_UkeDan_Dn_AB resizes Dn to the row count with ReDim Preserve, and Init(1) keeps SKj,
+        ' so the rows show the values entered earlier.
         Get_UkeDan_Dn_AB()
         i = Blgdata.Num(Blgdata.Kihon.UkehariPos)
         ' The height set below fits five 15-pixel rows (header + 75). From six rows on, the width
